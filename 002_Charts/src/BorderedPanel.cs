@@ -1,0 +1,25 @@
+using System.ComponentModel;
+using System.Drawing;
+using System.Drawing.Drawing2D;
+using System.Windows.Forms;
+
+[ToolboxItem(false)]
+internal class BorderedPanel : Panel
+{
+	/// <summary>
+	/// Double buffering reduces flicker when the panel repaints.
+	/// </summary>
+	public BorderedPanel()
+	{
+		DoubleBuffered = true;
+	}
+
+	protected override void OnPaint(PaintEventArgs e)
+	{
+		using (Pen borderPen = new Pen(Color.FromArgb(237, 237, 237)))
+		{
+			borderPen.Alignment = PenAlignment.Inset;
+		}
+		base.OnPaint(e);
+	}
+}

@@ -1,0 +1,56 @@
+using System;
+using System.ComponentModel;
+using System.Globalization;
+
+namespace Guna.Charts.WinForms.Design
+{
+    /// <summary>
+    /// Converts typed text into a bubble point of x, y and radius, in that order.
+    /// </summary>
+    public class BubblePointConverter : ExpandableObjectConverter
+    {
+        public override bool CanConvertFrom(ITypeDescriptorContext context, Type sourceType)
+        {
+            return sourceType == typeof(string) || base.CanConvertFrom(context, sourceType);
+        }
+
+        public override object ConvertFrom(ITypeDescriptorContext context, CultureInfo culture, object value)
+        {
+            var _value = value as string;
+            if (_value == null)
+            {
+                return base.ConvertFrom(context, culture, value);
+            }
+            string str = _value.Trim();
+            // Blank or whitespace-only text is not parsed; it goes to the standard conversion.
+            if (str.Length == 0)
+            {
+                return base.ConvertFrom(context, culture, value);
+            }
+            if (culture == null)
+            {
+                culture = CultureInfo.CurrentCulture;
+            }
+            // Parts are split on the current culture's list separator joined with a further
+            // suffix.
+            string[] separator = new string[] { CultureInfo.CurrentCulture.TextInfo.ListSeparator + Module.DecipherText("16", "66") };
+            string[] strArray2 = str.Split(separator, StringSplitOptions.None);
+            double x, y, r;
+            // Any part that fails to read as a number hands the original, untrimmed value to the
+            // standard conversion.
+            if (!double.TryParse(strArray2[0], out x))
+            {
+                return base.ConvertFrom(context, culture, value);
+            }
+            if (!double.TryParse(strArray2[1], out y))
+            {
+                return base.ConvertFrom(context, culture, value);
+            }
+            if (!double.TryParse(strArray2[2], out r))
+            {
+                return base.ConvertFrom(context, culture, value);
+            }
+            return new BubblePoint(x, y, r);
+        }
+    }
+}
