@@ -2,7 +2,7 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 
-internal static class ArrayExtensions
+internal static partial class ArrayExtensions
 {
     /// <summary>
     /// Resizes the array by one element and stores the item in the new last slot.
@@ -42,17 +42,6 @@ internal static class ArrayExtensions
         return list.ToArray();
     }
 
-    /// <summary>
-    /// Checks whether the array holds the given item.
-    /// </summary>
-    /// <param name="array">Source array.</param>
-    /// <param name="item">Item to look for.</param>
-    /// <returns>True when found.</returns>
-    public static bool Contains2<T>(this T[] array, T item)
-    {
-        // Uses the element type's default equality, so reference types compare by Equals.
-        return array.ToList().Contains(item);
-    }
 
     /// <summary>
     /// Returns a new array without the first occurrence of the item.
@@ -90,20 +79,6 @@ internal static class ArrayExtensions
         return list.ToArray();
     }
 
-    /// <summary>
-    /// Returns a new array without the elements matching the predicate.
-    /// </summary>
-    /// <param name="array">Source array.</param>
-    /// <param name="match">Condition of the elements to remove.</param>
-    /// <returns>New array.</returns>
-    public static T[] RemoveWhere<T>(this T[] array, Predicate<T> match)
-    {
-        List<T> list = array.ToList();
-        // Removes every match, not just the first; for example, [1, 2, 3] with x => x > 1 gives
-        // [1].
-        list.RemoveAll(match);
-        return list.ToArray();
-    }
 
     /// <summary>
     /// Wraps the text in double quotes.
@@ -117,23 +92,6 @@ internal static class ArrayExtensions
         return "\"" + text + "\"";
     }
 
-    /// <summary>
-    /// Turns the first character of the text to upper case.
-    /// </summary>
-    /// <param name="text">Source text.</param>
-    /// <returns>Changed text.</returns>
-    public static string CapitalizeFirst(this string text)
-    {
-        if (string.IsNullOrEmpty(text))
-        {
-            // Null and empty text come back as given.
-            return text;
-        }
-        char first = text.First();
-        // ToUpper follows the current culture, and only the first character changes; for example,
-        // "value" gives "Value".
-        return first.ToString().ToUpper() + text.Substring(1);
-    }
 
     /// <summary>
     /// Turns the first character of the text to lower case.

@@ -2,7 +2,7 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 
-internal static class ArrayExtensions
+internal static partial class ArrayExtensions
 {
 
     public static void AppendInPlace<T>(this T[] array, T item)

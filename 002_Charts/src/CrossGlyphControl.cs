@@ -7,11 +7,11 @@ using System.Windows.Forms;
 /// Shows only a cross glyph in ForeColor, with no border.
 /// </summary>
 [ToolboxItem(false)]
-internal class CrossGlyphControl : FlatButton
+internal class CrossGlyphControl : ThemedButton
 {
 	public CrossGlyphControl()
 	{
-		ShowBorder = false;
+		UseThickBorder = false;
 	}
 
 	/// <summary>

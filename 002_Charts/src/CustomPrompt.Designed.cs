@@ -23,10 +23,10 @@ partial class MainForm
 		this.licenseKeyLabel = new System.Windows.Forms.Label();
 		this.emailLabel = new System.Windows.Forms.Label();
 		this.emailInput = new HintTextBox();
-		this.activateButton = new FlatButton();
+		this.activateButton = new ThemedButton();
 		this.licenseKeyInput = new HintTextBox();
 		this.detailsPanel = new System.Windows.Forms.Panel();
-		this.detailsButton = new FlatButton();
+		this.detailsButton = new ThemedButton();
 		this.detailsList = new KeyValueListControl();
 		this.statusTimer = new System.Windows.Forms.Timer(this.components);
 		this.summaryPanel = new System.Windows.Forms.Panel();
@@ -92,7 +92,7 @@ partial class MainForm
 		this.activateButton.AutoSize = true;
 		this.activateButton.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
 		this.activateButton.BackColor = System.Drawing.Color.FromArgb(132, 62, 249);
-		this.activateButton.HoverColor = System.Drawing.Color.White;
+		this.activateButton.CustomColor = System.Drawing.Color.White;
 		this.activateButton.Font = new System.Drawing.Font(Module.DecipherText("6657535C57126E7D1462505E5C52575F51", "1524522924151308151524582F235A2A25"), 10F);
 		this.activateButton.ForeColor = System.Drawing.Color.White;
 		this.activateButton.Location = new System.Drawing.Point(37, 229);
@@ -139,7 +139,7 @@ partial class MainForm
 		this.detailsButton.AutoSize = true;
 		this.detailsButton.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
 		this.detailsButton.BackColor = System.Drawing.Color.FromArgb(132, 62, 249);
-		this.detailsButton.HoverColor = System.Drawing.Color.White;
+		this.detailsButton.CustomColor = System.Drawing.Color.White;
 		this.detailsButton.Font = new System.Drawing.Font(Module.DecipherText("6657535C57126E7D1462505E5C52575F51", "1524522924151308151524582F235A2A25"), 10F);
 		this.detailsButton.ForeColor = System.Drawing.Color.White;
 		this.detailsButton.Location = new System.Drawing.Point(40, 223);
@@ -350,7 +350,7 @@ partial class MainForm
 		// closeButton
 		// 
 		this.closeButton.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Right)));
-		this.closeButton.HoverColor = System.Drawing.Color.White;
+		this.closeButton.CustomColor = System.Drawing.Color.White;
 		this.closeButton.Location = new System.Drawing.Point(438, 0);
 		this.closeButton.Name = Module.DecipherText("565G2D4620515957724043462G5E", "258C83765C4E095E886F7EE50E34");
 		this.closeButton.Size = new System.Drawing.Size(40, 30);

@@ -34,7 +34,7 @@ internal static class DrawingExtensions
     /// <param name="backColor">The bottom color of the two.</param>
     /// <param name="opacity">A value (0 to 255) specifying how much of the background color is mixed into the result.</param>
     /// <param name="forceAlpha">If <c>true</c> then the alpha value of the blend is kept; otherwise the result is fully opaque.</param>
-    internal static Color InterpolateColor(this Color foreColor, Color backColor, double opacity, bool forceAlpha = true)
+    internal static Color InterpolateColor(Color foreColor, Color backColor, double opacity, bool forceAlpha = true)
     {
         // Transparent and Empty are both fully transparent but do not compare equal as Color
         // values. Mapping both to Empty lets the equality test below treat them as the same, and
@@ -295,139 +295,139 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static int Min(this int @this, int val) =>
+    internal static int Min(int @this, int val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static double Min(this double @this, double val) =>
+    internal static double Min(double @this, double val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static float Min(this float @this, float val) =>
+    internal static float Min(float @this, float val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static ulong Min(this ulong @this, ulong val) =>
+    internal static ulong Min(ulong @this, ulong val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static long Min(this long @this, long val) =>
+    internal static long Min(long @this, long val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static uint Min(this uint @this, uint val) =>
+    internal static uint Min(uint @this, uint val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static ushort Min(this ushort @this, ushort val) =>
+    internal static ushort Min(ushort @this, ushort val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static short Min(this short @this, short val) =>
+    internal static short Min(short @this, short val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static sbyte Min(this sbyte @this, sbyte val) =>
+    internal static sbyte Min(sbyte @this, sbyte val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static byte Min(this byte @this, byte val) =>
+    internal static byte Min(byte @this, byte val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the minimum value between the current instance and the specified value.
     /// </summary>
-    internal static decimal Min(this decimal @this, decimal val) =>
+    internal static decimal Min(decimal @this, decimal val) =>
           Math.Min(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static int Max(this int @this, int val) =>
+    internal static int Max(int @this, int val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static double Max(this double @this, double val) =>
+    internal static double Max(double @this, double val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static float Max(this float @this, float val) =>
+    internal static float Max(float @this, float val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static ulong Max(this ulong @this, ulong val) =>
+    internal static ulong Max(ulong @this, ulong val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static long Max(this long @this, long val) =>
+    internal static long Max(long @this, long val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static uint Max(this uint @this, uint val) =>
+    internal static uint Max(uint @this, uint val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static ushort Max(this ushort @this, ushort val) =>
+    internal static ushort Max(ushort @this, ushort val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static short Max(this short @this, short val) =>
+    internal static short Max(short @this, short val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static sbyte Max(this sbyte @this, sbyte val) =>
+    internal static sbyte Max(sbyte @this, sbyte val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static byte Max(this byte @this, byte val) =>
+    internal static byte Max(byte @this, byte val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the maximum value between the current instance and the specified value.
     /// </summary>
-    internal static decimal Max(this decimal @this, decimal val) =>
+    internal static decimal Max(decimal @this, decimal val) =>
           Math.Max(val, @this);
 
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static int Clamp(this int @this, int min, int max)
+    internal static int Clamp(int @this, int min, int max)
     {
         // Max is applied before Min, so when min is greater than max the result is always max.
         return (@this.Max(min)).Min(max);
@@ -436,7 +436,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static double Clamp(this double @this, double min, double max)
+    internal static double Clamp(double @this, double min, double max)
     {
         // Math.Max and Math.Min return NaN when either input is NaN, so a NaN value or bound gives
         // NaN.
@@ -446,7 +446,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static float Clamp(this float @this, float min, float max)
+    internal static float Clamp(float @this, float min, float max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -454,7 +454,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static ulong Clamp(this ulong @this, ulong min, ulong max)
+    internal static ulong Clamp(ulong @this, ulong min, ulong max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -462,7 +462,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static long Clamp(this long @this, long min, long max)
+    internal static long Clamp(long @this, long min, long max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -470,7 +470,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static uint Clamp(this uint @this, uint min, uint max)
+    internal static uint Clamp(uint @this, uint min, uint max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -478,7 +478,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static ushort Clamp(this ushort @this, ushort min, ushort max)
+    internal static ushort Clamp(ushort @this, ushort min, ushort max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -486,7 +486,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static short Clamp(this short @this, short min, short max)
+    internal static short Clamp(short @this, short min, short max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -494,7 +494,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static sbyte Clamp(this sbyte @this, sbyte min, sbyte max)
+    internal static sbyte Clamp(sbyte @this, sbyte min, sbyte max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -502,7 +502,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static byte Clamp(this byte @this, byte min, byte max)
+    internal static byte Clamp(byte @this, byte min, byte max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -510,7 +510,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Returns the current instance raised to at least <paramref name="min"/> and then limited to at most <paramref name="max"/>.
     /// </summary>
-    internal static decimal Clamp(this decimal @this, decimal min, decimal max)
+    internal static decimal Clamp(decimal @this, decimal min, decimal max)
     {
         return (@this.Max(min)).Min(max);
     }
@@ -531,7 +531,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Example: 25 of 200 is 12.5 percent. A val2 of 0 gives infinity or NaN.
     /// </summary>
-    internal static float PercentOf(this float val1, float val2) => (float)(val1 * 100d / val2);
+    internal static float PercentOf(float val1, float val2) => (float)(val1 * 100d / val2);
     /// <summary>
     /// Example: 25 percent of 80 is 20.
     /// </summary>
@@ -540,7 +540,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// This truncates toward zero: 1 of 3 is 33.33 percent, returned as 33.
     /// </summary>
-    internal static int PercentOf(this int v1, int v2) => (int)PercentOf((float)v1, (float)v2);
+    internal static int PercentOf(int v1, int v2) => (int)PercentOf((float)v1, (float)v2);
     internal static int ApplyPercent(this int v1, int v2) => (int)ApplyPercent((float)v1, (float)v2);
 
     /// <summary>
@@ -842,7 +842,7 @@ internal static class DrawingExtensions
         return TextFormatFlags.Default;
     }
 
-    internal static HorizontalAlignment ToHorizontalAlignment(this ContentAlignment align)
+    internal static HorizontalAlignment ToHorizontalAlignment(ContentAlignment align)
     {
         switch (align)
         {
@@ -951,7 +951,7 @@ internal static class DrawingExtensions
     /// </summary>
     /// <param name="r">The source <see cref="Rectangle"/> to change.</param>
     /// <param name="width">The new width of the <see cref="Rectangle"/>.</param>
-    internal static RectangleF WithWidth(this RectangleF r, float width)
+    internal static RectangleF WithWidth(RectangleF r, float width)
     {
         // RectangleF is a struct, so r is a copy. The caller's rectangle stays unchanged unless
         // the result is assigned back.
@@ -964,7 +964,7 @@ internal static class DrawingExtensions
     /// </summary>
     /// <param name="r">The source <see cref="Rectangle"/> to change.</param>
     /// <param name="height">The new height of the <see cref="Rectangle"/>.</param>
-    internal static RectangleF WithHeight(this RectangleF r, float height)
+    internal static RectangleF WithHeight(RectangleF r, float height)
     {
         r.Height = height;
         return r;
@@ -975,7 +975,7 @@ internal static class DrawingExtensions
     /// </summary>
     /// <param name="r">The source <see cref="Rectangle"/> to change.</param>
     /// <param name="x">The new X-coordinate value.</param>
-    internal static RectangleF WithX(this RectangleF r, float x)
+    internal static RectangleF WithX(RectangleF r, float x)
     {
         r.X = x;
         return r;
@@ -986,7 +986,7 @@ internal static class DrawingExtensions
     /// </summary>
     /// <param name="r">The source <see cref="Rectangle"/> to change.</param>
     /// <param name="y">The new Y-coordinate value.</param>
-    internal static RectangleF WithY(this RectangleF r, float y)
+    internal static RectangleF WithY(RectangleF r, float y)
     {
         r.Y = y;
         return r;
@@ -995,7 +995,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Changes the X and Y-coordinates of the specified <see cref="Rectangle"/>.
     /// </summary>
-    internal static RectangleF WithLocation(this RectangleF r, float x, float y)
+    internal static RectangleF WithLocation(RectangleF r, float x, float y)
     {
         r.X = x;
         r.Y = y;
@@ -1005,7 +1005,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Changes the location of the specified <see cref="Rectangle"/>.
     /// </summary>
-    internal static RectangleF WithLocation(this RectangleF r, PointF loc)
+    internal static RectangleF WithLocation(RectangleF r, PointF loc)
     {
         return r.WithLocation(loc.X, loc.Y);
     }
@@ -1018,7 +1018,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Changes the width and height of the specified <see cref="Rectangle"/>.
     /// </summary>
-    internal static RectangleF WithSize(this RectangleF r, float width, float height)
+    internal static RectangleF WithSize(RectangleF r, float width, float height)
     {
         r.Width = width;
         r.Height = height;
@@ -1028,7 +1028,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Changes the width and height of the specified <see cref="Rectangle"/> using the given <see cref="Size"/> structure.
     /// </summary>
-    internal static RectangleF WithSize(this RectangleF r, SizeF sz)
+    internal static RectangleF WithSize(RectangleF r, SizeF sz)
     {
         return r.WithSize(sz.Width, sz.Height);
     }
@@ -1335,7 +1335,7 @@ internal static class DrawingExtensions
     /// </summary>
     /// <param name="r">The source <see cref="Rectangle"/> to change.</param>
     /// <param name="width">The new width of the <see cref="Rectangle"/>.</param>
-    internal static Rectangle WithWidth(this Rectangle r, int width)
+    internal static Rectangle WithWidth(Rectangle r, int width)
     {
         // Rectangle is a struct passed by value, so the change applies only to the returned copy.
         r.Width = width;
@@ -1347,7 +1347,7 @@ internal static class DrawingExtensions
     /// </summary>
     /// <param name="r">The source <see cref="Rectangle"/> to change.</param>
     /// <param name="height">The new height of the <see cref="Rectangle"/>.</param>
-    internal static Rectangle WithHeight(this Rectangle r, int height)
+    internal static Rectangle WithHeight(Rectangle r, int height)
     {
         r.Height = height;
         return r;
@@ -1358,7 +1358,7 @@ internal static class DrawingExtensions
     /// </summary>
     /// <param name="r">The source <see cref="Rectangle"/> to change.</param>
     /// <param name="x">The new X-coordinate value.</param>
-    internal static Rectangle WithX(this Rectangle r, int x)
+    internal static Rectangle WithX(Rectangle r, int x)
     {
         r.X = x;
         return r;
@@ -1369,7 +1369,7 @@ internal static class DrawingExtensions
     /// </summary>
     /// <param name="r">The source <see cref="Rectangle"/> to change.</param>
     /// <param name="y">The new Y-coordinate value.</param>
-    internal static Rectangle WithY(this Rectangle r, int y)
+    internal static Rectangle WithY(Rectangle r, int y)
     {
         r.Y = y;
         return r;
@@ -1378,7 +1378,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Changes the X and Y-coordinates of the specified <see cref="Rectangle"/>.
     /// </summary>
-    internal static Rectangle WithLocation(this Rectangle r, int x, int y)
+    internal static Rectangle WithLocation(Rectangle r, int x, int y)
     {
         r.X = x;
         r.Y = y;
@@ -1388,7 +1388,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Changes the location of the specified <see cref="Rectangle"/>.
     /// </summary>
-    internal static Rectangle WithLocation(this Rectangle r, Point loc)
+    internal static Rectangle WithLocation(Rectangle r, Point loc)
     {
         return r.WithLocation(loc.X, loc.Y);
     }
@@ -1401,7 +1401,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Changes the width and height of the specified <see cref="Rectangle"/>.
     /// </summary>
-    internal static Rectangle WithSize(this Rectangle r, int width, int height)
+    internal static Rectangle WithSize(Rectangle r, int width, int height)
     {
         r.Width = width;
         r.Height = height;
@@ -1411,7 +1411,7 @@ internal static class DrawingExtensions
     /// <summary>
     /// Changes the width and height of the specified <see cref="Rectangle"/> using the given <see cref="Size"/> structure.
     /// </summary>
-    internal static Rectangle WithSize(this Rectangle r, Size sz)
+    internal static Rectangle WithSize(Rectangle r, Size sz)
     {
         return r.WithSize(sz.Width, sz.Height);
     }
@@ -2077,7 +2077,7 @@ internal static class DrawingExtensions
     }
 
 
-    internal static TextImageRelation MirrorForRightToLeft(this TextImageRelation rel, RightToLeft dir)
+    internal static TextImageRelation MirrorForRightToLeft(TextImageRelation rel, RightToLeft dir)
     {
         // Only the before/after relations swap in right-to-left. Above/below and Overlay are
         // returned unchanged.
@@ -2090,7 +2090,7 @@ internal static class DrawingExtensions
         return rel;
     }
 
-    internal static ContentAlignment MirrorForRightToLeft(this ContentAlignment align, RightToLeft dir)
+    internal static ContentAlignment MirrorForRightToLeft(ContentAlignment align, RightToLeft dir)
     {
         if (dir == RightToLeft.Yes)
         {

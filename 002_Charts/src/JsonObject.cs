@@ -29,7 +29,7 @@ internal class JsonObject : IEnumerable<KeyValuePair<string, object>>, IEnumerab
 				{
 					// If the text parses to something other than an object, parsed is null and the
 					// next line throws, so the catch leaves the container empty instead.
-					JsonObject parsed = new JsonParser(readStream).ReadValue() as JsonObject;
+					JsonObject parsed = new JsonParser(readStream).ParseValue() as JsonObject;
 					_values = parsed._values;
 				}
 			}
@@ -179,7 +179,7 @@ internal class JsonObject : IEnumerable<KeyValuePair<string, object>>, IEnumerab
 		int num = 0;
 		StringBuilder stringBuilder = new StringBuilder();
 		// Entries are written in dictionary enumeration order, comma-separated, with the key
-		// quoted as is.
+		// quoted as is, inside braces.
 		foreach (KeyValuePair<string, object> item in obj._values)
 		{
 			if (num > 0)
@@ -191,7 +191,7 @@ internal class JsonObject : IEnumerable<KeyValuePair<string, object>>, IEnumerab
 			stringBuilder.Append(SerializeValue(item.Value));
 			num++;
 		}
-		return string.Format("{0}", stringBuilder);
+		return string.Format("{{{0}}}", stringBuilder);
 	}
 
 	private string SerializeValue(object value)
@@ -220,7 +220,7 @@ internal class JsonObject : IEnumerable<KeyValuePair<string, object>>, IEnumerab
 			stringBuilder.Append(SerializeValue(item));
 			num++;
 		}
-		return string.Format("{0}", stringBuilder);
+		return string.Format("[{0}]", stringBuilder);
 	}
 
 	private T Deserialize<T>(string json)

@@ -17,9 +17,15 @@ internal sealed class JsonParser {
     /// </summary>
     private static readonly Int64 EpochTicks = (new DateTime(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc)).Ticks;
 
-    private static readonly Regex DateRegex =
+    /// <summary>
+    /// Built on first use, when a string that starts with an escape is tested as a date, so a
+    /// pattern that does not compile fails that parse alone and not every parse.
+    /// </summary>
+    private static Regex dateRegex;
+
+    private static Regex DateRegex => dateRegex ?? (dateRegex =
         new Regex(Module.DecipherText("6619015645576D1D1F0C0E45285552427C1C066E7419086H6F1D6G1E6C", "18C9CD9390CF6D8685D284926601E4CED7B9C89A21BD2CF38EC3383D70"),
-        RegexOptions.Compiled);
+        RegexOptions.Compiled));
 
     private const Int32 MaxDepth = 200;
 
@@ -246,9 +252,9 @@ internal sealed class JsonParser {
         throw new ArgumentException(Module.DecipherText("76535415435347465646441344474650515G0H137E5H4352595C5114545F5F46555D4E19", "0420516633503734503535153535472320587C617C2837542A285166225A28355028351B"));
     }
 
-    private Cipher ParseObject() {
+    private JsonObject ParseObject() {
         ReadChar();
-        Cipher result = new Cipher();
+        JsonObject result = new JsonObject();
         while (true) {
             Char current = PeekNonWhitespace();
             if (current == '\0') {

@@ -44,13 +44,13 @@ internal class LicenseManager2
         subtitle = info.Subtitle;
         priority = info.Priority;
         title = info.Title;
-        productVersion = Module.ED8H7J6D9F6D5F7X8V9("46011902", "30771B75");
+        productVersion = Module.DecipherText("46011902", "30771B75");
         tooltip = info.Tooltip;
         icon = info.Icon;
         category = info.Category;
         group = info.Group;
         tint = info.Tint;
-        currentAction = Module.ED8H7J6D9F6D5F7X8V9("0H565950", "0F255923");
+        currentAction = Module.DecipherText("0H565950", "0F255923");
         machineId = WindowUtilities.GetMachineId();
         machineName = WindowUtilities.GetMachineName();
 
@@ -78,7 +78,7 @@ internal class LicenseManager2
 
         // A licence whose status matches this value is limited by activationCount; any other
         // status is limited by checkCount.
-        if (LicenseInfo.GetString(Module.ED8H7J6D9F6D5F7X8V9("464754414140", "353554323446")) == Module.ED8H7J6D9F6D5F7X8V9("7651465F4757", "0722412F3750"))
+        if (LicenseInfo.GetString(Module.DecipherText("464754414140", "353554323446")) == Module.DecipherText("7651465F4757", "0722412F3750"))
         {
             if (activationCount >= maxActivationCount)
                 return;
@@ -100,28 +100,28 @@ internal class LicenseManager2
 
     public void ActivateLicense(string email, string licenseKey)
     {
-        SendRequest(Module.ED8H7J6D9F6D5F7X8V9("7651465F47533256", "0722412F37543224"), email, licenseKey);
+        SendRequest(Module.DecipherText("7651465F47533256", "0722412F37543224"), email, licenseKey);
     }
 
     public void DeactivateLicense(string email, string licenseKey)
     {
-        SendRequest(Module.ED8H7J6D9F6D5F7X8V9("66535E5E5F533257", "1020592F25543224"), email, licenseKey);
+        SendRequest(Module.DecipherText("66535E5E5F533257", "1020592F25543224"), email, licenseKey);
     }
 
     public void ValidateLicense(string email, string licenseKey)
     {
-        SendRequest(Module.ED8H7J6D9F6D5F7X8V9("76575556405D43524150", "02245425355C30204123"), email, licenseKey);
+        SendRequest(Module.DecipherText("76575556405D43524150", "02245425355C30204123"), email, licenseKey);
     }
 
     public void ReleaseActivation(string email)
     {
-        SendRequest(Module.ED8H7J6D9F6D5F7X8V9("6657454151404766465F575H79544E", "1424443324463215472F20590D244C"), email, string.Empty);
+        SendRequest(Module.DecipherText("6657454151404766465F575H79544E", "1424443324463215472F20590D244C"), email, string.Empty);
     }
 
     // Validates the license that is currently held in memory
     public void ValidateStoredLicense()
     {
-        ValidateLicense(LicenseInfo.GetString(Module.ED8H7J6D9F6D5F7X8V9("565H225E58", "232C542F2D")), LicenseInfo.GetString(Module.ED8H7J6D9F6D5F7X8V9("2F8240AC66C18EADE608", "2A1DA41F156E859DDAB2")));
+        ValidateLicense(LicenseInfo.GetString(Module.DecipherText("565H225E58", "232C542F2D")), LicenseInfo.GetString(Module.DecipherText("2F8240AC66C18EADE608", "2A1DA41F156E859DDAB2")));
     }
 
     #endregion Public Members
@@ -134,7 +134,7 @@ internal class LicenseManager2
         // currentAction holds the value set in the constructor while no request is running. Any
         // other value means a reply is still pending, so the new request is dropped without
         // queueing.
-        if (currentAction != Module.ED8H7J6D9F6D5F7X8V9("0H565950", "0F255923"))
+        if (currentAction != Module.DecipherText("0H565950", "0F255923"))
             return;
 
         // currentAction is set before the worker starts because BuildRequest reads it to fill the
@@ -157,67 +157,67 @@ internal class LicenseManager2
 
         // The first three known errors are passed to listeners unchanged. Only the fourth leads to
         // inspecting the response body.
-        if (error == Module.ED8H7J6D9F6D5F7X8V9("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E"))
+        if (error == Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E"))
         {
-            message = Module.ED8H7J6D9F6D5F7X8V9("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E");
+            message = Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E");
         }
-        else if (error == Module.ED8H7J6D9F6D5F7X8V9("665D5550574747", "122858232E4032"))
+        else if (error == Module.DecipherText("665D5550574747", "122858232E4032"))
         {
-            message = Module.ED8H7J6D9F6D5F7X8V9("665D5550574747", "122858232E4032");
+            message = Module.DecipherText("665D5550574747", "122858232E4032");
         }
-        else if (error == Module.ED8H7J6D9F6D5F7X8V9("66574642524173535C5C5844775762502351505721", "15244730244705205B282E410424672320562E2451"))
+        else if (error == Module.DecipherText("66574642524173535C5C5844775762502351505721", "15244730244705205B282E410424672320562E2451"))
         {
-            message = Module.ED8H7J6D9F6D5F7X8V9("66574642524173535C5C5844775762502351505721", "15244730244705205B282E410424672320562E2451");
+            message = Module.DecipherText("66574642524173535C5C5844775762502351505721", "15244730244705205B282E410424672320562E2451");
         }
-        else if (error == Module.ED8H7J6D9F6D5F7X8V9("66465756534146", "15345625244635"))
+        else if (error == Module.DecipherText("66465756534146", "15345625244635"))
         {
             // This is the default message when the body is empty or matches none of the patterns
             // below.
-            message = Module.ED8H7J6D9F6D5F7X8V9("765E3564445G545H5658", "0289F32755C3A13CE871");
+            message = Module.DecipherText("765E3564445G545H5658", "0289F32755C3A13CE871");
 
             if (!string.IsNullOrEmpty(response))
             {
-                if (response.Contains(Module.ED8H7J6D9F6D5F7X8V9("060705107H594210005C345F56", "7289261E18229740B0758C234C")))
+                if (response.Contains(Module.DecipherText("060705107H594210005C345F56", "7289261E18229740B0758C234C")))
                 {
-                    message = Module.ED8H7J6D9F6D5F7X8V9("765F31725G455G56710404", "082E41002E402825017675");
+                    message = Module.DecipherText("765F31725G455G56710404", "082E41002E402825017675");
                 }
-                else if (response.Contains(Module.ED8H7J6D9F6D5F7X8V9("767G156966637673746964647862677274", "020F661911670903701912610713610305"))
-                    || response.Contains(Module.ED8H7J6D9F6D5F7X8V9("767G156966637673746971797779607H7575667G6H730E7F797976", "0233E7A57F971BF7132BEF6CFD3A71ABBA1D09AC9A3E80ED79C7D4"))
-                    || response.Contains(Module.ED8H7J6D9F6D5F7X8V9("7653465F5453325D595D14475F124E5F24124H53534450555E164655421226535C52505H5F5750", "0820432F265432285A2861412961412E241531245736205223614227321525205B2524592A2451")))
+                else if (response.Contains(Module.DecipherText("767G156966637673746964647862677274", "020F661911670903701912610713610305"))
+                    || response.Contains(Module.DecipherText("767G156966637673746971797779607H7575667G6H730E7F797976", "0233E7A57F971BF7132BEF6CFD3A71ABBA1D09AC9A3E80ED79C7D4"))
+                    || response.Contains(Module.DecipherText("7653465F5453325D595D14475F124E5F24124H53534450555E164655421226535C52505H5F5750", "0820432F265432285A2861412961412E241531245736205223614227321525205B2524592A2451")))
                 {
-                    message = Module.ED8H7J6D9F6D5F7X8V9("765E3564445G545H5658", "0289F32755C3A13CE871");
+                    message = Module.DecipherText("765E3564445G545H5658", "0289F32755C3A13CE871");
                 }
-                else if (response.Contains(Module.ED8H7J6D9F6D5F7X8V9("767G156966637673746971797779607H7575667G78680C7G6E756C787364", "020D9B85B4DC2218F6272275B150EA55A92ACA92B883BE1AA6D2F39B55C8")))
+                else if (response.Contains(Module.DecipherText("767G156966637673746971797779607H7575667G78680C7G6E756C787364", "020D9B85B4DC2218F6272275B150EA55A92ACA92B883BE1AA6D2F39B55C8")))
                 {
-                    message = Module.ED8H7J6D9F6D5F7X8V9("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E");
+                    message = Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E");
                 }
-                else if (response.Contains(Module.ED8H7J6D9F6D5F7X8V9("46574744595F4557", "342446362E5B3524")))
+                else if (response.Contains(Module.DecipherText("46574744595F4557", "342446362E5B3524")))
                 {
                     try
                     {
                         // The payload is read from the response, decoded and parsed. Any exception
                         // on this path is caught below and reported as one fixed message, and the
                         // stored token stays as it was.
-                        JsonObject reply = WindowUtilities.ToConfig(WindowUtilities.DecodeEntry(WindowUtilities.ReadConfigValue(response, Module.ED8H7J6D9F6D5F7X8V9("46574744595F4557", "342446362E5B3524"))));
+                        JsonObject reply = WindowUtilities.ToConfig(WindowUtilities.DecodeEntry(WindowUtilities.ReadConfigValue(response, Module.DecipherText("46574744595F4557", "342446362E5B3524"))));
 
                         // A reply without a status field leaves LicenseInfo and the stored token
                         // unchanged, and only the message chosen above is reported.
-                        if (!string.IsNullOrEmpty(reply.GetString(Module.ED8H7J6D9F6D5F7X8V9("464754414140", "353554323446"))))
+                        if (!string.IsNullOrEmpty(reply.GetString(Module.DecipherText("464754414140", "353554323446"))))
                         {
-                            action = reply.GetString(Module.ED8H7J6D9F6D5F7X8V9("46574541514047", "34244433244632"));
-                            message = reply.GetString(Module.ED8H7J6D9F6D5F7X8V9("464754414140", "353554323446"));
-                            string token = reply.GetString(Module.ED8H7J6D9F6D5F7X8V9("2F5D5D5058415600", "2A17621F58C9CC29"));
-                            string tokenKey = reply.GetString(Module.ED8H7J6D9F6D5F7X8V9("2F5D5D5058415600294046", "2A3E7BBE71CE906BA66D86"));
+                            action = reply.GetString(Module.DecipherText("46574541514047", "34244433244632"));
+                            message = reply.GetString(Module.DecipherText("464754414140", "353554323446"));
+                            string token = reply.GetString(Module.DecipherText("2F5D5D5058415600", "2A17621F58C9CC29"));
+                            string tokenKey = reply.GetString(Module.DecipherText("2F5D5D5058415600294046", "2A3E7BBE71CE906BA66D86"));
                             string stored = WindowUtilities.ReadStoredValue(token, tokenKey);
                             JsonObject license = ParseLicense(stored);
-                            string status = license.GetString(Module.ED8H7J6D9F6D5F7X8V9("464754414140", "353554323446"));
+                            string status = license.GetString(Module.DecipherText("464754414140", "353554323446"));
 
                             // For this action the in-memory licence is reset only when the reply
                             // message matches; otherwise the current licence is kept. Every other
                             // action replaces it with the licence parsed from the reply.
-                            if (action == Module.ED8H7J6D9F6D5F7X8V9("76575556405D43524150", "02245425355C30204123"))
+                            if (action == Module.DecipherText("76575556405D43524150", "02245425355C30204123"))
                             {
-                                if (message == Module.ED8H7J6D9F6D5F7X8V9("66465756534146", "15345625244635"))
+                                if (message == Module.DecipherText("66465756534146", "15345625244635"))
                                     LicenseInfo = CreateDefaultLicense();
                             }
                             else
@@ -228,7 +228,7 @@ internal class LicenseManager2
                             // The token is kept only for the two statuses tested here. Any other
                             // status clears the stored record, so the next LoadStoredToken returns
                             // an empty string.
-                            if (status == Module.ED8H7J6D9F6D5F7X8V9("7651465F4757", "0722412F3750") || status == Module.ED8H7J6D9F6D5F7X8V9("764D495F475722", "0339452F335022"))
+                            if (status == Module.DecipherText("7651465F4757", "0722412F3750") || status == Module.DecipherText("764D495F475722", "0339452F335022"))
                                 SaveToken(token, tokenKey);
                             else
                                 ClearToken();
@@ -236,19 +236,19 @@ internal class LicenseManager2
                             // activationCount is capped at maxActivationCount (1). After one
                             // increment, CheckLicenseStatus stops rechecking a licence with this
                             // status.
-                            if ((action == Module.ED8H7J6D9F6D5F7X8V9("66535E5E5F533257", "1020592F25543224") || status == Module.ED8H7J6D9F6D5F7X8V9("7651465F4757", "0722412F3750"))
+                            if ((action == Module.DecipherText("66535E5E5F533257", "1020592F25543224") || status == Module.DecipherText("7651465F4757", "0722412F3750"))
                                 && activationCount < maxActivationCount)
                                 activationCount++;
 
                             // When this request leaves the licence without the tested status, the
                             // licensing window is opened with the countdown.
-                            if (action == Module.ED8H7J6D9F6D5F7X8V9("66535E5E5F533257", "1020592F25543224") && status != Module.ED8H7J6D9F6D5F7X8V9("7651465F4757", "0722412F3750"))
+                            if (action == Module.DecipherText("66535E5E5F533257", "1020592F25543224") && status != Module.DecipherText("7651465F4757", "0722412F3750"))
                                 ShowLicensingForm(false);
                         }
                     }
                     catch
                     {
-                        message = Module.ED8H7J6D9F6D5F7X8V9("0F5D5D505841567D2842575G5C54", "0ADB817238289A4D7F9DD182F36A");
+                        message = Module.DecipherText("0F5D5D505841567D2842575G5C54", "0ADB817238289A4D7F9DD182F36A");
                     }
                 }
             }
@@ -259,7 +259,7 @@ internal class LicenseManager2
         RaiseLicensingChanged(GetStatusCode(action), message);
         // This reset runs on every path, including after a caught parse failure, so a failed reply
         // never blocks later requests.
-        currentAction = Module.ED8H7J6D9F6D5F7X8V9("0H565950", "0F255923");
+        currentAction = Module.DecipherText("0H565950", "0F255923");
     }
 
     // Maps a request action to the status code reported to listeners
@@ -267,13 +267,13 @@ internal class LicenseManager2
     {
         // Codes 1 to 4 follow the request order of the public methods. 0 means idle or an unknown
         // action.
-        if (action == Module.ED8H7J6D9F6D5F7X8V9("7651465F47533256", "0722412F37543224"))
+        if (action == Module.DecipherText("7651465F47533256", "0722412F37543224"))
             return 1;
-        if (action == Module.ED8H7J6D9F6D5F7X8V9("66535E5E5F533257", "1020592F25543224"))
+        if (action == Module.DecipherText("66535E5E5F533257", "1020592F25543224"))
             return 2;
-        if (action == Module.ED8H7J6D9F6D5F7X8V9("76575556405D43524150", "02245425355C30204123"))
+        if (action == Module.DecipherText("76575556405D43524150", "02245425355C30204123"))
             return 3;
-        if (action == Module.ED8H7J6D9F6D5F7X8V9("6657454151404766465F575H79544E", "1424443324463215472F20590D244C"))
+        if (action == Module.DecipherText("6657454151404766465F575H79544E", "1424443324463215472F20590D244C"))
             return 4;
         return 0;
     }
@@ -294,20 +294,20 @@ internal class LicenseManager2
     private JsonObject CreateDefaultLicense()
     {
         JsonObject license = new JsonObject();
-        license[Module.ED8H7J6D9F6D5F7X8V9("464057477957", "333250340851")] = "";
+        license[Module.DecipherText("464057477957", "333250340851")] = "";
         license["email"] = "";
         license["licenseKey"] = "";
         license["activations"] = "";
         // All three date fields use the same format string, so ParseLicense can read the expiry
         // date back with ParseExact.
-        license["createdAt"] = DateTime.Now.ToString(Module.ED8H7J6D9F6D5F7X8V9("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"));
-        license[Module.ED8H7J6D9F6D5F7X8V9("2F5343406556575H", "2A2046321250232F")] = DateTime.Now.ToString(Module.ED8H7J6D9F6D5F7X8V9("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"));
-        license[Module.ED8H7J6D9F6D5F7X8V9("564D495F474D02524751", "2354D714E0E6D598E58F")] = DateTime.Now.ToString(Module.ED8H7J6D9F6D5F7X8V9("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"));
-        license[Module.ED8H7J6D9F6D5F7X8V9("46415E51345146674F4553", "36335A22345632154C3624")] = "";
+        license["createdAt"] = DateTime.Now.ToString(Module.DecipherText("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"));
+        license[Module.DecipherText("2F5343406556575H", "2A2046321250232F")] = DateTime.Now.ToString(Module.DecipherText("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"));
+        license[Module.DecipherText("564D495F474D02524751", "2354D714E0E6D598E58F")] = DateTime.Now.ToString(Module.DecipherText("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"));
+        license[Module.DecipherText("46415E51345146674F4553", "36335A22345632154C3624")] = "";
         license["productName"] = "";
         license["licenseType"] = "";
-        license["status"] = Module.ED8H7J6D9F6D5F7X8V9("0H5E30555H5D53", "0F2F43272D5C22");
-        license[Module.ED8H7J6D9F6D5F7X8V9("56534451565F414D", "25204123265A3438")] = "";
+        license["status"] = Module.DecipherText("0H5E30555H5D53", "0F2F43272D5C22");
+        license[Module.DecipherText("56534451565F414D", "25204123265A3438")] = "";
         license["remainingActivations"] = 0;
         return license;
     }
@@ -319,18 +319,18 @@ internal class LicenseManager2
         // the stored data count as no licence, and a default one is returned.
         JsonObject license = new JsonObject(text);
 
-        if (string.IsNullOrEmpty(license.GetString(Module.ED8H7J6D9F6D5F7X8V9("565H225E58", "232C542F2D")))
-            || string.IsNullOrEmpty(license.GetString(Module.ED8H7J6D9F6D5F7X8V9("2F8240AC66C18EADE608", "2A1DA41F156E859DDAB2")))
-            || license.GetString(Module.ED8H7J6D9F6D5F7X8V9("5657425F50570H56", "2224432F22500F25")) != WindowUtilities.GetMachineName())
+        if (string.IsNullOrEmpty(license.GetString(Module.DecipherText("565H225E58", "232C542F2D")))
+            || string.IsNullOrEmpty(license.GetString(Module.DecipherText("2F8240AC66C18EADE608", "2A1DA41F156E859DDAB2")))
+            || license.GetString(Module.DecipherText("5657425F50570H56", "2224432F22500F25")) != WindowUtilities.GetMachineName())
             return CreateDefaultLicense();
 
-        if (license.GetString(Module.ED8H7J6D9F6D5F7X8V9("464754414140", "353554323446")) == Module.ED8H7J6D9F6D5F7X8V9("7651465F4757", "0722412F3750"))
+        if (license.GetString(Module.DecipherText("464754414140", "353554323446")) == Module.DecipherText("7651465F4757", "0722412F3750"))
         {
             // ParseExact throws if the stored date does not fit the format. The constructor and
             // RefreshLicenseInfo do not catch this.
-            DateTime expiresAt = DateTime.ParseExact(license.GetString(Module.ED8H7J6D9F6D5F7X8V9("564D495F474D02524751", "2354D714E0E6D598E58F")),
-                Module.ED8H7J6D9F6D5F7X8V9("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"),
-                CultureInfo.CreateSpecificCulture(Module.ED8H7J6D9F6D5F7X8V9("565E6D646D", "232F181312")));
+            DateTime expiresAt = DateTime.ParseExact(license.GetString(Module.DecipherText("564D495F474D02524751", "2354D714E0E6D598E58F")),
+                Module.DecipherText("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"),
+                CultureInfo.CreateSpecificCulture(Module.DecipherText("565E6D646D", "232F181312")));
             // The date is measured against today at midnight. An expiry of tomorrow at 00:00 gives
             // 1.0 days and stays valid; today's date gives 0 and the status is changed.
             TimeSpan remaining = expiresAt - DateTime.Now.Date;
@@ -338,7 +338,7 @@ internal class LicenseManager2
             // The cast truncates, so 0.9 days left counts as 0 and the licence is marked with the
             // other status.
             if ((int)remaining.TotalDays < 1)
-                license[Module.ED8H7J6D9F6D5F7X8V9("464754414140", "353554323446")] = Module.ED8H7J6D9F6D5F7X8V9("764D495F475722", "0339452F335022");
+                license[Module.DecipherText("464754414140", "353554323446")] = Module.DecipherText("764D495F475722", "0339452F335022");
         }
 
         return license;
@@ -351,15 +351,15 @@ internal class LicenseManager2
         // true.
         if (string.IsNullOrEmpty(token) || string.IsNullOrEmpty(tokenKey))
         {
-            WindowUtilities.SaveRecord(label, Module.ED8H7J6D9F6D5F7X8V9("0F5D5D50584156", "0A2856232F4623"), productVersion, string.Empty);
+            WindowUtilities.SaveRecord(label, Module.DecipherText("0F5D5D50584156", "0A2856232F4623"), productVersion, string.Empty);
             return true;
         }
 
         JsonObject record = new JsonObject();
-        record[Module.ED8H7J6D9F6D5F7X8V9("2F5D5D50584156", "2A2856232F4623")] = token;
-        record[Module.ED8H7J6D9F6D5F7X8V9("564745", "293545")] = tokenKey;
+        record[Module.DecipherText("2F5D5D50584156", "2A2856232F4623")] = token;
+        record[Module.DecipherText("564745", "293545")] = tokenKey;
 
-        return WindowUtilities.SaveRecord(label, Module.ED8H7J6D9F6D5F7X8V9("0F5D5D50584156", "0A2856232F4623"), productVersion, record.ToString());
+        return WindowUtilities.SaveRecord(label, Module.DecipherText("0F5D5D50584156", "0A2856232F4623"), productVersion, record.ToString());
     }
 
     private bool ClearToken()
@@ -370,7 +370,7 @@ internal class LicenseManager2
     // Reads the stored token and uses it to retrieve the saved license
     private string LoadStoredToken()
     {
-        string stored = WindowUtilities.LoadRecord(label, Module.ED8H7J6D9F6D5F7X8V9("0F5D5D50584156", "0A2856232F4623"), productVersion);
+        string stored = WindowUtilities.LoadRecord(label, Module.DecipherText("0F5D5D50584156", "0A2856232F4623"), productVersion);
 
         if (string.IsNullOrEmpty(stored))
             return string.Empty;
@@ -380,11 +380,11 @@ internal class LicenseManager2
         try
         {
             JsonObject record = new JsonObject(stored);
-            string token = record.GetString(Module.ED8H7J6D9F6D5F7X8V9("2F5D5D50584156", "2A2856232F4623"));
-            string tokenKey = record.GetString(Module.ED8H7J6D9F6D5F7X8V9("564745", "293545"));
+            string token = record.GetString(Module.DecipherText("2F5D5D50584156", "2A2856232F4623"));
+            string tokenKey = record.GetString(Module.DecipherText("564745", "293545"));
 
             // A token that contains this marker is treated as having no stored licence.
-            if (token.Contains(Module.ED8H7J6D9F6D5F7X8V9("79", "7C")))
+            if (token.Contains(Module.DecipherText("79", "7C")))
                 result = string.Empty;
             else
                 result = WindowUtilities.ReadStoredValue(token, tokenKey);
@@ -401,15 +401,15 @@ internal class LicenseManager2
     private string BuildRequest(string email, string licenseKey)
     {
         JsonObject request = new JsonObject();
-        request[Module.ED8H7J6D9F6D5F7X8V9("46574541514047", "34244433244632")] = currentAction;
-        request[Module.ED8H7J6D9F6D5F7X8V9("565H225E58", "232C542F2D")] = email;
-        request[Module.ED8H7J6D9F6D5F7X8V9("2F8240AC66C18EADE608", "2A1DA41F156E859DDAB2")] = licenseKey;
-        request[Module.ED8H7J6D9F6D5F7X8V9("46415E51345146674F45537C56", "366AD494A35BB8E19220B8DF0B")] = priority.ToString();
-        request[Module.ED8H7J6D9F6D5F7X8V9("2F5D5D505841567728535H5E56665147315D5G5E", "2A648DADE4512398B1AC47D0D2CE1865236A18BF")] = productVersion;
-        request[Module.ED8H7J6D9F6D5F7X8V9("5657425F50570H56", "2224432F22500F25")] = machineId;
-        request[Module.ED8H7J6D9F6D5F7X8V9("2H53535F5H5E207E595827", "2BBFD8075BB53B095F92E2")] = machineName;
-        request[Module.ED8H7J6D9F6D5F7X8V9("2F5F26545C76564621", "2A93B04C7DC0A22CAA")] = DateTime.Now.ToString(Module.ED8H7J6D9F6D5F7X8V9("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"));
-        request[Module.ED8H7J6D9F6D5F7X8V9("2F5F26545C7656462163585H52", "2ADBF9A526E3CD2AA8FB7B445C")] = DateTime.Now.ToString();
+        request[Module.DecipherText("46574541514047", "34244433244632")] = currentAction;
+        request[Module.DecipherText("565H225E58", "232C542F2D")] = email;
+        request[Module.DecipherText("2F8240AC66C18EADE608", "2A1DA41F156E859DDAB2")] = licenseKey;
+        request[Module.DecipherText("46415E51345146674F45537C56", "366AD494A35BB8E19220B8DF0B")] = priority.ToString();
+        request[Module.DecipherText("2F5D5D505841567728535H5E56665147315D5G5E", "2A648DADE4512398B1AC47D0D2CE1865236A18BF")] = productVersion;
+        request[Module.DecipherText("5657425F50570H56", "2224432F22500F25")] = machineId;
+        request[Module.DecipherText("2H53535F5H5E207E595827", "2BBFD8075BB53B095F92E2")] = machineName;
+        request[Module.DecipherText("2F5F26545C76564621", "2A93B04C7DC0A22CAA")] = DateTime.Now.ToString(Module.DecipherText("3H4C414F6G7G0D1D2753", "3FF7B78E8793651E7505"));
+        request[Module.DecipherText("2F5F26545C7656462163585H52", "2ADBF9A526E3CD2AA8FB7B445C")] = DateTime.Now.ToString();
         // The whole payload is serialized and encoded as one value, then sent under the single
         // "request" field.
         return WindowUtilities.DecodeLowerEntry(request.ToString());
@@ -426,7 +426,7 @@ internal class LicenseManager2
         // Polls every 500 ms until the application flag is set and no request is in flight, so the
         // reload never overlaps a reply that may rewrite the stored token. The loop has no timeout
         // and keeps the worker thread busy until both hold.
-        while (!AppState.G2C1F201A142D0503071E0C || currentAction != Module.ED8H7J6D9F6D5F7X8V9("0H565950", "0F255923"))
+        while (!AppState.G2C1F201A142D0503071E0C || currentAction != Module.DecipherText("0H565950", "0F255923"))
             Thread.Sleep(500);
 
         LicenseInfo = ParseLicense(LoadStoredToken());
@@ -435,8 +435,8 @@ internal class LicenseManager2
 
     private void OnLicenseInfoRefreshed(Task task)
     {
-        if (LicenseInfo.GetString(Module.ED8H7J6D9F6D5F7X8V9("464754414140", "353554323446")) == Module.ED8H7J6D9F6D5F7X8V9("7651465F4757", "0722412F3750"))
-            DeactivateLicense(LicenseInfo.GetString(Module.ED8H7J6D9F6D5F7X8V9("565H225E58", "232C542F2D")), LicenseInfo.GetString(Module.ED8H7J6D9F6D5F7X8V9("2F8240AC66C18EADE608", "2A1DA41F156E859DDAB2")));
+        if (LicenseInfo.GetString(Module.DecipherText("464754414140", "353554323446")) == Module.DecipherText("7651465F4757", "0722412F3750"))
+            DeactivateLicense(LicenseInfo.GetString(Module.DecipherText("565H225E58", "232C542F2D")), LicenseInfo.GetString(Module.DecipherText("2F8240AC66C18EADE608", "2A1DA41F156E859DDAB2")));
         else
             ShowLicensingForm(false);
     }

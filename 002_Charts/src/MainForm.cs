@@ -13,7 +13,7 @@ internal partial class MainForm : CallbackForm
 	private IContainer components = null;
 
 	#region Design Blocks Start
-	private FlatButton activateButton;
+	private ThemedButton activateButton;
 
 	private HintTextBox emailInput;
 
@@ -25,7 +25,7 @@ internal partial class MainForm : CallbackForm
 
 	private System.Windows.Forms.Panel summaryPanel;
 	private System.Windows.Forms.Panel detailsPanel;
-	private FlatButton detailsButton;
+	private ThemedButton detailsButton;
 	private System.Windows.Forms.Label licenseKeyLabel;
 	private System.Windows.Forms.Label emailLabel;
 	private System.Windows.Forms.Label subtitleLabel;
@@ -77,35 +77,35 @@ internal partial class MainForm : CallbackForm
 				}
 				else if (message == Module.DecipherText("0F5D5D50584156702C5D55595654", "0A91562EA92B4FFDFB1256D4BD94"))
 				{
-					ShowNotice(UiStrings.ActivationMessages.LicenseDisabled[0], UiStrings.ActivationMessages.LicenseDisabled[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.LicenseDisabled[0], LicenseMessages.ActivationMessages.LicenseDisabled[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567D2842575G5C54", "0ADB817238289A4D7F9DD182F36A"))
 				{
-					ShowNotice(UiStrings.ActivationMessages.LicenseInvalid[0], UiStrings.ActivationMessages.LicenseInvalid[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.LicenseInvalid[0], LicenseMessages.ActivationMessages.LicenseInvalid[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567H274E5H5H465F", "0ADFE3E216E8B63E507875C7A02B"))
 				{
-					ShowNotice(UiStrings.ActivationMessages.LicenseNotFound[0], UiStrings.ActivationMessages.LicenseNotFound[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.LicenseNotFound[0], LicenseMessages.ActivationMessages.LicenseNotFound[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567E295C734C5C4332502H46", "0ADA056AB8468B6A26B96C681FD52D5AD57C"))
 				{
-					ShowNotice(UiStrings.ActivationMessages.LicenseInUse[0], UiStrings.ActivationMessages.LicenseInUse[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.LicenseInUse[0], LicenseMessages.ActivationMessages.LicenseInUse[1]);
 				}
 				else if (message == Module.DecipherText("765E3564445G545H5658", "0289F32755C3A13CE871"))
 				{
-					ShowNotice(UiStrings.ActivationMessages.ServerError[0], UiStrings.ActivationMessages.ServerError[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.ServerError[0], LicenseMessages.ActivationMessages.ServerError[1]);
 				}
 				else if (message == Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E"))
 				{
-					ShowNotice(UiStrings.ActivationMessages.NoConnection[0], UiStrings.ActivationMessages.NoConnection[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.NoConnection[0], LicenseMessages.ActivationMessages.NoConnection[1]);
 				}
 				else if (message == Module.DecipherText("765F31725G455G56710404", "082E41002E402825017675"))
 				{
-					ShowNotice(UiStrings.ActivationMessages.RequestFailed[0], UiStrings.ActivationMessages.RequestFailed[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.RequestFailed[0], LicenseMessages.ActivationMessages.RequestFailed[1]);
 				}
 				else if (message == Module.DecipherText("665D5550574747", "122858232E4032"))
 				{
-					ShowNotice(UiStrings.ActivationMessages.UnknownError[0], UiStrings.ActivationMessages.UnknownError[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.UnknownError[0], LicenseMessages.ActivationMessages.UnknownError[1]);
 				}
 				break;
 			case 3:
@@ -121,23 +121,23 @@ internal partial class MainForm : CallbackForm
 				}
 				else if (message == Module.DecipherText("765359592656", "00205C2A2451"))
 				{
-					ShowNotice(UiStrings.TrialMessages.TrialUnavailable[0], UiStrings.TrialMessages.TrialUnavailable[1]);
+					ShowNotice(LicenseMessages.TrialMessages.TrialUnavailable[0], LicenseMessages.TrialMessages.TrialUnavailable[1]);
 				}
 				else if (message == Module.DecipherText("765E3564445G545H5658", "0289F32755C3A13CE871"))
 				{
-					ShowNotice(UiStrings.TrialMessages.ServerError[0], UiStrings.TrialMessages.ServerError[1]);
+					ShowNotice(LicenseMessages.TrialMessages.ServerError[0], LicenseMessages.TrialMessages.ServerError[1]);
 				}
 				else if (message == Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E"))
 				{
-					ShowNotice(UiStrings.TrialMessages.NoConnection[0], UiStrings.TrialMessages.NoConnection[1]);
+					ShowNotice(LicenseMessages.TrialMessages.NoConnection[0], LicenseMessages.TrialMessages.NoConnection[1]);
 				}
 				else if (message == Module.DecipherText("765F31725G455G56710404", "082E41002E402825017675"))
 				{
-					ShowNotice(UiStrings.TrialMessages.RequestFailed[0], UiStrings.TrialMessages.RequestFailed[1]);
+					ShowNotice(LicenseMessages.TrialMessages.RequestFailed[0], LicenseMessages.TrialMessages.RequestFailed[1]);
 				}
 				else if (message == Module.DecipherText("665D5550574747", "122858232E4032"))
 				{
-					ShowNotice(UiStrings.TrialMessages.UnknownError[0], UiStrings.TrialMessages.UnknownError[1]);
+					ShowNotice(LicenseMessages.TrialMessages.UnknownError[0], LicenseMessages.TrialMessages.UnknownError[1]);
 				}
 				break;
 			case 4:
@@ -147,35 +147,35 @@ internal partial class MainForm : CallbackForm
 				}
 				else if (message == Module.DecipherText("0F5D5D50584156702C5D55595654", "0A91562EA92B4FFDFB1256D4BD94"))
 				{
-					ShowNotice(UiStrings.DeactivationMessages.LicenseDisabled[0], UiStrings.DeactivationMessages.LicenseDisabled[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.LicenseDisabled[0], LicenseMessages.DeactivationMessages.LicenseDisabled[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567D2842575G5C54", "0ADB817238289A4D7F9DD182F36A"))
 				{
-					ShowNotice(UiStrings.DeactivationMessages.LicenseInvalid[0], UiStrings.DeactivationMessages.LicenseInvalid[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.LicenseInvalid[0], LicenseMessages.DeactivationMessages.LicenseInvalid[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567H274E5H5H465F", "0ADFE3E216E8B63E507875C7A02B"))
 				{
-					ShowNotice(UiStrings.DeactivationMessages.LicenseNotFound[0], UiStrings.DeactivationMessages.LicenseNotFound[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.LicenseNotFound[0], LicenseMessages.DeactivationMessages.LicenseNotFound[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567E295C734C5C4332502H46", "0ADA056AB8468B6A26B96C681FD52D5AD57C"))
 				{
-					ShowNotice(UiStrings.DeactivationMessages.LicenseInUse[0], UiStrings.DeactivationMessages.LicenseInUse[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.LicenseInUse[0], LicenseMessages.DeactivationMessages.LicenseInUse[1]);
 				}
 				else if (message == Module.DecipherText("765E3564445G545H5658", "0289F32755C3A13CE871"))
 				{
-					ShowNotice(UiStrings.DeactivationMessages.ServerError[0], UiStrings.DeactivationMessages.ServerError[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.ServerError[0], LicenseMessages.DeactivationMessages.ServerError[1]);
 				}
 				else if (message == Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E"))
 				{
-					ShowNotice(UiStrings.DeactivationMessages.NoConnection[0], UiStrings.DeactivationMessages.NoConnection[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.NoConnection[0], LicenseMessages.DeactivationMessages.NoConnection[1]);
 				}
 				else if (message == Module.DecipherText("765F31725G455G56710404", "082E41002E402825017675"))
 				{
-					ShowNotice(UiStrings.DeactivationMessages.RequestFailed[0], UiStrings.DeactivationMessages.RequestFailed[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.RequestFailed[0], LicenseMessages.DeactivationMessages.RequestFailed[1]);
 				}
 				else if (message == Module.DecipherText("665D5550574747", "122858232E4032"))
 				{
-					ShowNotice(UiStrings.DeactivationMessages.UnknownError[0], UiStrings.DeactivationMessages.UnknownError[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.UnknownError[0], LicenseMessages.DeactivationMessages.UnknownError[1]);
 				}
 				break;
 		}
@@ -205,7 +205,7 @@ internal partial class MainForm : CallbackForm
 		{
 			if (e.Button == MouseButtons.Left)
 			{
-				WindowMonitor.DragWindow(Handle);
+				WindowUtilities.DragWindow(Handle);
 			}
 		};
 		// Plain header children also start a window drag, so the borderless form can be moved from
@@ -218,7 +218,7 @@ internal partial class MainForm : CallbackForm
 			{
 				continue;
 			}
-			control.MouseDown += (sender, e) => WindowMonitor.DragWindow(Handle);
+			control.MouseDown += (sender, e) => WindowUtilities.DragWindow(Handle);
 		}
 		footerLabel.Paint += (sender, e) =>
 		{
@@ -238,7 +238,7 @@ internal partial class MainForm : CallbackForm
 		emailInput.FocusBorderColor = HighlightColor;
 		modeCheckBox.UncheckedColor = HighlightColor;
 		modeCheckBox.CheckedColor = HighlightColor;
-		WindowMonitor.SetWindowAttribute(Handle);
+		WindowUtilities.SetWindowCornerPreference(Handle);
 	}
 
 	/// <summary>
@@ -270,13 +270,13 @@ internal partial class MainForm : CallbackForm
 	}
 
 	/// <summary>
-	/// The e-mail must be non-empty and match WindowMonitor.MatchesPattern. A key is required only
+	/// The e-mail must be non-empty and match WindowUtilities.MatchesPattern. A key is required only
 	/// when modeCheckBox is unchecked. A field that fails gets a coral focus border and the focus.
 	/// A field that passes gets its normal highlight colour back.
 	/// </summary>
 	private void ActivateButton_Click(object sender, EventArgs e)
 	{
-		if (string.IsNullOrEmpty(emailInput.Text) || !WindowMonitor.MatchesPattern(emailInput.Text))
+		if (string.IsNullOrEmpty(emailInput.Text) || !WindowUtilities.MatchesPattern(emailInput.Text))
 		{
 			emailInput.FocusBorderColor = Color.Coral;
 			emailInput.Focus();

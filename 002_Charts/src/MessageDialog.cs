@@ -12,7 +12,7 @@ internal class MessageDialog : Form
         InitializeComponent();
         // Needs Handle, and reading Handle here forces the native window to be created before the
         // dialog is first shown.
-        WindowMonitor.SetWindowAttribute(Handle);
+        WindowUtilities.SetWindowCornerPreference(Handle);
     }
 
     protected override void OnLoad(System.EventArgs e)
@@ -66,7 +66,7 @@ internal class MessageDialog : Form
         contentPanel = new System.Windows.Forms.Panel();
         messageLabel = new System.Windows.Forms.Label();
         closeButton = new CrossGlyphControl();
-        okButton = new FlatButton();
+        okButton = new ThemedButton();
         contentPanel.SuspendLayout();
         this.SuspendLayout();
         //
@@ -98,7 +98,7 @@ internal class MessageDialog : Form
         //closeButton
         //
         closeButton.Anchor = (System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Right);
-        closeButton.HoverColor = System.Drawing.Color.White;
+        closeButton.CustomColor = System.Drawing.Color.White;
         closeButton.Location = new System.Drawing.Point(361, 2);
         closeButton.Margin = new System.Windows.Forms.Padding(4, 3, 4, 3);
         closeButton.Name = Module.DecipherText("565G2D4620515957724043462G5E", "258C83765C4E095E886F7EE50E34");
@@ -113,7 +113,7 @@ internal class MessageDialog : Form
         okButton.AutoSize = true;
         okButton.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
         okButton.BackColor = System.Drawing.Color.Coral;
-        okButton.HoverColor = System.Drawing.Color.White;
+        okButton.CustomColor = System.Drawing.Color.White;
         okButton.Font = new System.Drawing.Font(Module.DecipherText("6657535C57126E7D1462505E5C52575F51", "1524522924151308151524582F235A2A25"), 10F);
         okButton.ForeColor = System.Drawing.Color.White;
         okButton.Location = new System.Drawing.Point(161, 272);
@@ -167,7 +167,7 @@ internal class MessageDialog : Form
 
     private CrossGlyphControl closeButton;
 
-    private FlatButton okButton;
+    private ThemedButton okButton;
 
     private Panel contentPanel;
 }
