@@ -10,6 +10,11 @@ using Microsoft.Win32;
 /// </summary>
 internal static class AppConstants
 {
+    /// <summary>
+    /// The licensing window's name, and the name of the mutex that keeps it to one window.
+    /// </summary>
+    public const string G2C08 = "LicensingWindow";
+
     private static bool? _isWindows11;
 
     private static string _machineId = string.Empty;

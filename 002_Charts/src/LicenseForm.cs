@@ -807,13 +807,13 @@ internal class LicenseForm : LicensingForm
 		// on any button.
 		if (e.Button == MouseButtons.Left)
 		{
-			WindowUtilities.StartCaptionDrag(this.Handle);
+			WindowUtilities.DragWindow(this.Handle);
 		}
 	}
 
 	private void headerControl_MouseDown(object sender, MouseEventArgs e)
 	{
-		WindowUtilities.StartCaptionDrag(this.Handle);
+		WindowUtilities.DragWindow(this.Handle);
 	}
 
 	private void footerLabel_Paint(object sender, PaintEventArgs e)

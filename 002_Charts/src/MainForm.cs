@@ -77,7 +77,7 @@ internal partial class MainForm : CallbackForm
 				}
 				else if (message == Module.DecipherText("0F5D5D50584156702C5D55595654", "0A91562EA92B4FFDFB1256D4BD94"))
 				{
-					ShowNotice(LicenseMessages.ActivationMessages.LicenseDisabled[0], LicenseMessages.ActivationMessages.LicenseDisabled[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.LicenseBlocked[0], LicenseMessages.ActivationMessages.LicenseBlocked[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567D2842575G5C54", "0ADB817238289A4D7F9DD182F36A"))
 				{
@@ -85,27 +85,27 @@ internal partial class MainForm : CallbackForm
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567H274E5H5H465F", "0ADFE3E216E8B63E507875C7A02B"))
 				{
-					ShowNotice(LicenseMessages.ActivationMessages.LicenseNotFound[0], LicenseMessages.ActivationMessages.LicenseNotFound[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.ActivationMaximum[0], LicenseMessages.ActivationMessages.ActivationMaximum[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567E295C734C5C4332502H46", "0ADA056AB8468B6A26B96C681FD52D5AD57C"))
 				{
-					ShowNotice(LicenseMessages.ActivationMessages.LicenseInUse[0], LicenseMessages.ActivationMessages.LicenseInUse[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.LicenseNotFound[0], LicenseMessages.ActivationMessages.LicenseNotFound[1]);
 				}
 				else if (message == Module.DecipherText("765E3564445G545H5658", "0289F32755C3A13CE871"))
 				{
-					ShowNotice(LicenseMessages.ActivationMessages.ServerError[0], LicenseMessages.ActivationMessages.ServerError[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.ActivationServerError[0], LicenseMessages.ActivationMessages.ActivationServerError[1]);
 				}
 				else if (message == Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E"))
 				{
-					ShowNotice(LicenseMessages.ActivationMessages.NoConnection[0], LicenseMessages.ActivationMessages.NoConnection[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.NoInternetConnection[0], LicenseMessages.ActivationMessages.NoInternetConnection[1]);
 				}
 				else if (message == Module.DecipherText("765F31725G455G56710404", "082E41002E402825017675"))
 				{
-					ShowNotice(LicenseMessages.ActivationMessages.RequestFailed[0], LicenseMessages.ActivationMessages.RequestFailed[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.ActionServerError[0], LicenseMessages.ActivationMessages.ActionServerError[1]);
 				}
 				else if (message == Module.DecipherText("665D5550574747", "122858232E4032"))
 				{
-					ShowNotice(LicenseMessages.ActivationMessages.UnknownError[0], LicenseMessages.ActivationMessages.UnknownError[1]);
+					ShowNotice(LicenseMessages.ActivationMessages.ActivationTimeout[0], LicenseMessages.ActivationMessages.ActivationTimeout[1]);
 				}
 				break;
 			case 3:
@@ -121,23 +121,23 @@ internal partial class MainForm : CallbackForm
 				}
 				else if (message == Module.DecipherText("765359592656", "00205C2A2451"))
 				{
-					ShowNotice(LicenseMessages.TrialMessages.TrialUnavailable[0], LicenseMessages.TrialMessages.TrialUnavailable[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.DeactivationFailed[0], LicenseMessages.DeactivationMessages.DeactivationFailed[1]);
 				}
 				else if (message == Module.DecipherText("765E3564445G545H5658", "0289F32755C3A13CE871"))
 				{
-					ShowNotice(LicenseMessages.TrialMessages.ServerError[0], LicenseMessages.TrialMessages.ServerError[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.DeactivationServerError[0], LicenseMessages.DeactivationMessages.DeactivationServerError[1]);
 				}
 				else if (message == Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E"))
 				{
-					ShowNotice(LicenseMessages.TrialMessages.NoConnection[0], LicenseMessages.TrialMessages.NoConnection[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.DeactivationNoInternet[0], LicenseMessages.DeactivationMessages.DeactivationNoInternet[1]);
 				}
 				else if (message == Module.DecipherText("765F31725G455G56710404", "082E41002E402825017675"))
 				{
-					ShowNotice(LicenseMessages.TrialMessages.RequestFailed[0], LicenseMessages.TrialMessages.RequestFailed[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.ServerNotFoundError[0], LicenseMessages.DeactivationMessages.ServerNotFoundError[1]);
 				}
 				else if (message == Module.DecipherText("665D5550574747", "122858232E4032"))
 				{
-					ShowNotice(LicenseMessages.TrialMessages.UnknownError[0], LicenseMessages.TrialMessages.UnknownError[1]);
+					ShowNotice(LicenseMessages.DeactivationMessages.DeactivationTimeout[0], LicenseMessages.DeactivationMessages.DeactivationTimeout[1]);
 				}
 				break;
 			case 4:
@@ -147,35 +147,35 @@ internal partial class MainForm : CallbackForm
 				}
 				else if (message == Module.DecipherText("0F5D5D50584156702C5D55595654", "0A91562EA92B4FFDFB1256D4BD94"))
 				{
-					ShowNotice(LicenseMessages.DeactivationMessages.LicenseDisabled[0], LicenseMessages.DeactivationMessages.LicenseDisabled[1]);
+					ShowNotice(LicenseMessages.LicenseKeyMessages.LicenseKeyBlocked[0], LicenseMessages.LicenseKeyMessages.LicenseKeyBlocked[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567D2842575G5C54", "0ADB817238289A4D7F9DD182F36A"))
 				{
-					ShowNotice(LicenseMessages.DeactivationMessages.LicenseInvalid[0], LicenseMessages.DeactivationMessages.LicenseInvalid[1]);
+					ShowNotice(LicenseMessages.LicenseKeyMessages.InvalidLicenseKey[0], LicenseMessages.LicenseKeyMessages.InvalidLicenseKey[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567H274E5H5H465F", "0ADFE3E216E8B63E507875C7A02B"))
 				{
-					ShowNotice(LicenseMessages.DeactivationMessages.LicenseNotFound[0], LicenseMessages.DeactivationMessages.LicenseNotFound[1]);
+					ShowNotice(LicenseMessages.LicenseKeyMessages.MaximumActivationReached[0], LicenseMessages.LicenseKeyMessages.MaximumActivationReached[1]);
 				}
 				else if (message == Module.DecipherText("0F5D5D505841567E295C734C5C4332502H46", "0ADA056AB8468B6A26B96C681FD52D5AD57C"))
 				{
-					ShowNotice(LicenseMessages.DeactivationMessages.LicenseInUse[0], LicenseMessages.DeactivationMessages.LicenseInUse[1]);
+					ShowNotice(LicenseMessages.LicenseKeyMessages.LicenseKeyNotFound[0], LicenseMessages.LicenseKeyMessages.LicenseKeyNotFound[1]);
 				}
 				else if (message == Module.DecipherText("765E3564445G545H5658", "0289F32755C3A13CE871"))
 				{
-					ShowNotice(LicenseMessages.DeactivationMessages.ServerError[0], LicenseMessages.DeactivationMessages.ServerError[1]);
+					ShowNotice(LicenseMessages.LicenseKeyMessages.ActivationResponseError[0], LicenseMessages.LicenseKeyMessages.ActivationResponseError[1]);
 				}
 				else if (message == Module.DecipherText("765F0658585E5E51325E2F5E", "0809FC2526C814401892001E"))
 				{
-					ShowNotice(LicenseMessages.DeactivationMessages.NoConnection[0], LicenseMessages.DeactivationMessages.NoConnection[1]);
+					ShowNotice(LicenseMessages.LicenseKeyMessages.NoInternetConnectionWithKey[0], LicenseMessages.LicenseKeyMessages.NoInternetConnectionWithKey[1]);
 				}
 				else if (message == Module.DecipherText("765F31725G455G56710404", "082E41002E402825017675"))
 				{
-					ShowNotice(LicenseMessages.DeactivationMessages.RequestFailed[0], LicenseMessages.DeactivationMessages.RequestFailed[1]);
+					ShowNotice(LicenseMessages.LicenseKeyMessages.NotFoundResponseError[0], LicenseMessages.LicenseKeyMessages.NotFoundResponseError[1]);
 				}
 				else if (message == Module.DecipherText("665D5550574747", "122858232E4032"))
 				{
-					ShowNotice(LicenseMessages.DeactivationMessages.UnknownError[0], LicenseMessages.DeactivationMessages.UnknownError[1]);
+					ShowNotice(LicenseMessages.LicenseKeyMessages.LicenseActivationTimeout[0], LicenseMessages.LicenseKeyMessages.LicenseActivationTimeout[1]);
 				}
 				break;
 		}

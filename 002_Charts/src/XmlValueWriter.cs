@@ -21,6 +21,7 @@ internal static class XmlValueWriter
         FontSizeSuffix = Module.DecipherText("665D4251", "15284F23");
         FontStyleSuffix = Module.DecipherText("66474E5826", "15354C2A24");
         random = new Random();
+        IsInitialized = true;
     }
     internal static string RandomString(int length)
     {
@@ -89,7 +90,7 @@ internal static class XmlValueWriter
                                 AppendProperty
                                 (
                                     builder, name + FontFamilySuffix,
-                                    font.Name
+                                    font.FontName
                                 )
                             ),
                             name + FontSizeSuffix, font.Size + 3
@@ -139,11 +140,19 @@ internal static class XmlValueWriter
     {
         return color.A == 0 || color.IsEmpty ?
                    ConfigKeys.Transparent :
-                   ConfigKeys.Rgba + ConfigKeys.OpenParenthesis +
+                   ConfigKeys.Rgba + ConfigKeys.OpenParen +
                    String.Join(ConfigKeys.Comma,
                     color.R, color.G, color.B,
                     XmlConvert.ToString(color.A / 255.0)) +
-                   ConfigKeys.CloseParenthesis;
+                   ConfigKeys.CloseParen;
+    }
+
+    /// <summary>
+    /// The colour as #RRGGBB, for the page's style; alpha is left out.
+    /// </summary>
+    internal static string ColorToHex(Color color)
+    {
+        return "#" + color.R.ToString("X2") + color.G.ToString("X2") + color.B.ToString("X2");
     }
 
     public static StringBuilder AppendValue

@@ -143,6 +143,7 @@ namespace Guna.Charts.WinForms
             // InnerList skips the per-item hooks, so the whole batch raises one Invalidate from
             // OnAddRangeComplete instead of one per item.
             InnerList.AddRange(collection);
+            foreach (T item in collection) RegisterElement(item as IChartElement);
             OnAddRangeComplete();
         }
 
@@ -150,6 +151,7 @@ namespace Guna.Charts.WinForms
         {
             OnAddRange();
             InnerList.AddRange(collection);
+            foreach (T item in collection) RegisterElement(item as IChartElement);
             OnAddRangeComplete();
         }
 

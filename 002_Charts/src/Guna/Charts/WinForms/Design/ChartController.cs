@@ -118,6 +118,8 @@ namespace Guna.Charts.WinForms.Design
             if (!isReady)
             {
                 isReady = true;
+                // The program is ready once a chart's page has loaded; the licence check waits for it.
+                AppState.G2C1F201A142D0503071E0C = true;
 
                 SetBackColor(chart.BackColor);
                 UpdateAsync();
@@ -233,7 +235,7 @@ namespace Guna.Charts.WinForms.Design
                 return;
             }
 
-            ComponentHooks.InvokeWithComponent(chart);
+            DesignerBootstrap.InitializeIfRuntime(chart);
 
             if (queueCount < 0)
             {
@@ -314,7 +316,7 @@ namespace Guna.Charts.WinForms.Design
 
             if (XmlValueWriter.IsInitialized)
             {
-                XmlValueWriter.EndObject(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.BeginObject(sb), ConfigKeys.Datasets, chart.Datasets)), ConfigKeys.Labels, new string[0])), ConfigKeys.Palette, chart.PaletteCustomColors));
+                XmlValueWriter.EndObject(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.BeginObject(sb), ConfigKeys.Datasets, chart.Datasets)), ConfigKeys.Labels, new string[0])), ConfigKeys.Palettes, chart.PaletteCustomColors));
             }
 
             return sb;
@@ -330,7 +332,7 @@ namespace Guna.Charts.WinForms.Design
 
             if (XmlValueWriter.IsInitialized)
             {
-                XmlValueWriter.EndObject(XmlValueWriter.EndObject(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.EndObject(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.BeginObject(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.WriteSeparator(XmlValueWriter.WriteProperty(XmlValueWriter.BeginObject(XmlValueWriter.BeginObject(sb), ConfigKeys.Options), ConfigKeys.Responsive, true)), ConfigKeys.MaintainAspectRatio, false)), ConfigKeys.Tooltips, chart.Tooltips)), ConfigKeys.Animation, chart.Animation)), ConfigKeys.Legend, chart.Legend)), ConfigKeys.Title, chart.Title)), ConfigKeys.Scales), ConfigKeys.XAxes, chart.XAxes)), ConfigKeys.YAxes, chart.YAxes))), ConfigKeys.Zoom, chart.Zoom)), ConfigKeys.Scale, chart.ZAxes)));
+                XmlValueWriter.EndObject(XmlValueWriter.EndObject(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.EndObject(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.BeginObject(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.BeginObject(XmlValueWriter.BeginObject(sb), ConfigKeys.Options), ConfigKeys.Responsive, true)), ConfigKeys.MaintainAspectRatio, false)), ConfigKeys.Tooltips, chart.Tooltips)), ConfigKeys.Animation, chart.Animation)), ConfigKeys.Legend, chart.Legend)), ConfigKeys.Title, chart.Title)), ConfigKeys.Scales), ConfigKeys.XAxes, chart.XAxes)), ConfigKeys.YAxes, chart.YAxes))), ConfigKeys.Zoom, chart.Zoom)), ConfigKeys.Scale, chart.ZAxes)));
             }
 
             return sb;
