@@ -7,9 +7,9 @@ internal static partial class ArrayExtensions
     /// <summary>
     /// Resizes the array by one element and stores the item in the new last slot.
     /// </summary>
-    /// <param name="array">Source array.</param>
+    /// <param name="array">Source array; the caller's variable receives the resized array.</param>
     /// <param name="item">Item to store.</param>
-    public static void AppendItemInPlace<T>(this T[] array, T item)
+    public static void AppendItemInPlace<T>(ref T[] array, T item)
     {
         Array.Resize(ref array, array.Length + 1);
         array[array.Length - 1] = item;

@@ -5,7 +5,7 @@ using System.Linq;
 internal static partial class ArrayExtensions
 {
 
-    public static void AppendInPlace<T>(this T[] array, T item)
+    public static void AppendInPlace<T>(ref T[] array, T item)
     {
         Array.Resize(ref array, array.Length + 1);
         array[array.Length - 1] = item;

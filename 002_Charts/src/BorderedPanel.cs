@@ -19,6 +19,7 @@ internal class BorderedPanel : Panel
 		using (Pen borderPen = new Pen(Color.FromArgb(237, 237, 237)))
 		{
 			borderPen.Alignment = PenAlignment.Inset;
+			e.Graphics.DrawRectangle(borderPen, 0, 0, Width - 1, Height - 1);
 		}
 		base.OnPaint(e);
 	}

@@ -128,7 +128,7 @@ internal class ColorCheckBox : CheckBox
 		// The mark area is inset 4 px on each side; the default 16x16 box gives an 8x8 mark area.
 		Rectangle markRectangle = ContentLayoutHelpers.Deflate(boxRectangle, 4);
 		int spacing = 3;
-		Color boxFillColor = (Checked ? uncheckedColor : fillColor);
+		Color boxFillColor = (Checked ? checkedColor : fillColor);
 		Color boxBorderColor = (Checked ? checkedColor : borderColor);
 		graphics.Clear(BackColor);
 		// Focus is shown only by darkening the border toward black.

@@ -1389,10 +1389,9 @@ internal static class ContentLayoutHelpers
 
     internal static Rectangle InflateHorizontal(this Rectangle rectangle, int value)
     {
-      // The single-value Rectangle versions of InflateHorizontal, InflateVertical,
-      // DeflateHorizontal and DeflateVertical touch only the left or top edge. The RectangleF
-      // versions apply the value to both edges.
-      return Inflate(rectangle, value, 0, 0, 0);
+      // The single-value versions of InflateHorizontal, InflateVertical, DeflateHorizontal and
+      // DeflateVertical apply the value to both edges.
+      return Inflate(rectangle, value, 0, value, 0);
     }
 
     internal static Rectangle InflateVertical(this Rectangle rectangle, int top, int bottom)
@@ -1402,7 +1401,7 @@ internal static class ContentLayoutHelpers
 
     internal static Rectangle InflateVertical(this Rectangle rectangle, int value)
     {
-      return Inflate(rectangle, 0, value, 0, 0);
+      return Inflate(rectangle, 0, value, 0, value);
     }
 
     internal static Rectangle Deflate(this Rectangle rectangle, int left, int top, int right,
@@ -1433,7 +1432,7 @@ internal static class ContentLayoutHelpers
 
     internal static Rectangle DeflateHorizontal(this Rectangle rectangle, int value)
     {
-      return Deflate(rectangle, value, 0, 0, 0);
+      return Deflate(rectangle, value, 0, value, 0);
     }
 
     internal static Rectangle DeflateVertical(this Rectangle rectangle, int top, int bottom)
@@ -1443,7 +1442,7 @@ internal static class ContentLayoutHelpers
 
     internal static Rectangle DeflateVertical(this Rectangle rectangle, int value)
     {
-      return Deflate(rectangle, 0, value, 0, 0);
+      return Deflate(rectangle, 0, value, 0, value);
     }
 
     internal static RectangleF Deflate2(this RectangleF rectangle, float left, float top,

@@ -21,12 +21,15 @@ internal class CrossGlyphControl : ThemedButton
 	private Image CreateCrossImage(Color color)
 	{
 		Bitmap bitmap = new Bitmap(10, 10);
-		Graphics graphics = Graphics.FromImage(bitmap);
-		graphics.SmoothingMode = SmoothingMode.AntiAlias;
-		graphics.DrawLine(new Pen(color, 1f), new Point(0, 0), new Point(10, 10));
-		graphics.DrawLine(new Pen(color, 1f), new Point(0, 9), new Point(9, 0));
-		graphics.DrawLine(new Pen(color, 1f), new Point(0, 0), new Point(10, 10));
-		graphics.DrawLine(new Pen(color, 1f), new Point(0, 9), new Point(9, 0));
+		using (Graphics graphics = Graphics.FromImage(bitmap))
+		using (Pen pen = new Pen(color, 1f))
+		{
+			graphics.SmoothingMode = SmoothingMode.AntiAlias;
+			graphics.DrawLine(pen, new Point(0, 0), new Point(10, 10));
+			graphics.DrawLine(pen, new Point(0, 9), new Point(9, 0));
+			graphics.DrawLine(pen, new Point(0, 0), new Point(10, 10));
+			graphics.DrawLine(pen, new Point(0, 9), new Point(9, 0));
+		}
 		return bitmap;
 	}
 
@@ -34,6 +37,9 @@ internal class CrossGlyphControl : ThemedButton
 	{
 		base.OnPaint(pevent);
 		// Centers the 10x10 glyph in the client area.
-		pevent.Graphics.DrawImage(CreateCrossImage(ForeColor), ContentLayoutHelpers.AlignInRectangle(ClientRectangle, 10, 10, ContentAlignment.MiddleCenter));
+		using (Image cross = CreateCrossImage(ForeColor))
+		{
+			pevent.Graphics.DrawImage(cross, ContentLayoutHelpers.AlignInRectangle(ClientRectangle, 10, 10, ContentAlignment.MiddleCenter));
+		}
 	}
 }

@@ -1502,10 +1502,10 @@ internal static class DrawingExtensions
     /// <summary>
     /// Inflates the current <see cref="Rectangle"/> instance by the specified amounts without resizing the control.
     /// </summary>
-    /// <param name="leftright">The amount to inflate the left edge of the control with.</param>
+    /// <param name="leftright">The amount to inflate the left and right edge of the control concurrently with.</param>
     internal static Rectangle ExpandHorizontal(this Rectangle r, int leftright)
     {
-        return r.ExpandBy(leftright, 0, 0, 0);
+        return r.ExpandBy(leftright, 0, leftright, 0);
     }
 
     /// <summary>
@@ -1519,10 +1519,10 @@ internal static class DrawingExtensions
     /// <summary>
     /// Inflates the current <see cref="Rectangle"/> instance by the specified amounts without resizing the control.
     /// </summary>
-    /// <param name="topbottom">The amount to inflate the top edge of the control with.</param>
+    /// <param name="topbottom">The amount to inflate the top and bottom edges of the control concurrently with.</param>
     internal static Rectangle ExpandVertical(this Rectangle r, int topbottom)
     {
-        return r.ExpandBy(0, topbottom, 0, 0);
+        return r.ExpandBy(0, topbottom, 0, topbottom);
     }
 
     /// <summary>
@@ -1571,7 +1571,7 @@ internal static class DrawingExtensions
     /// </summary>
     internal static Rectangle ShrinkHorizontal(this Rectangle r, int leftright)
     {
-        return r.ShrinkBy(leftright, 0, 0, 0);
+        return r.ShrinkBy(leftright, 0, leftright, 0);
     }
 
     /// <summary>
@@ -1587,7 +1587,7 @@ internal static class DrawingExtensions
     /// </summary>
     internal static Rectangle ShrinkVertical(this Rectangle r, int topbottom)
     {
-        return r.ShrinkBy(0, topbottom, 0, 0);
+        return r.ShrinkBy(0, topbottom, 0, topbottom);
     }
     #endregion
 

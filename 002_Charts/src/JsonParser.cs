@@ -226,7 +226,7 @@ internal sealed class JsonParser {
         StringBuilder builder = new StringBuilder();
         builder.Append(current);
         while (true) {
-            current = PeekNonWhitespace();
+            current = PeekChar();
             if (!Char.IsDigit(current) && current != '.' && current != 'E' && current != 'e' && current != '-' && current != '+') {
                 break;
             }

@@ -356,6 +356,7 @@ internal class WatermarkTextBox : UserControl
 			textbox.MouseUp += new MouseEventHandler(TextBox_MouseUp);
 			textbox.MouseLeave += new EventHandler(TextBox_MouseLeave);
 			textbox.HandleDestroyed += new EventHandler(TextBox_HandleDestroyed);
+			textbox.HandleCreated += new EventHandler(TextBox_HandleCreated);
 		}
 
 		private void Recall()
@@ -418,15 +419,14 @@ internal class WatermarkTextBox : UserControl
 			{
                 System.Windows.Forms.TextFormatFlags flags = System.Windows.Forms.TextFormatFlags.Default;
                 System.Windows.Forms.HorizontalAlignment textAlign = textBox.TextAlign;
-				// In right-to-left layout Left and Right swap; Center is also turned into Left
-				// here, because every non-Left value maps to Left.
+				// In right-to-left layout Left and Right swap; Center stays centred.
 				if (textBox.RightToLeft == RightToLeft.Yes)
 				{
 					if (textAlign == HorizontalAlignment.Left)
 					{
 						textAlign = HorizontalAlignment.Right;
 					}
-					else
+					else if (textAlign == HorizontalAlignment.Right)
 					{
 						textAlign = HorizontalAlignment.Left;
 					}
@@ -486,7 +486,8 @@ internal class WatermarkTextBox : UserControl
 
 		/// <summary>
 		/// When the text box handle goes away, the subclass is detached so this wrapper does not
-		/// keep a dead handle; any exception from DestroyHandle is ignored.
+		/// keep a dead handle; any exception from DestroyHandle is ignored. A new handle of the
+		/// text box is subclassed again in TextBox_HandleCreated.
 		/// </summary>
 		private void TextBox_HandleDestroyed(object sender, EventArgs e)
 		{
@@ -498,6 +499,11 @@ internal class WatermarkTextBox : UserControl
 			catch
 			{
 			}
+		}
+
+		private void TextBox_HandleCreated(object sender, EventArgs e)
+		{
+			AssignHandle(textBox.Handle);
 		}
 	}
 }

@@ -93,7 +93,7 @@ internal static class XmlValueWriter
                                     font.FontName
                                 )
                             ),
-                            name + FontSizeSuffix, font.Size + 3
+                            name + FontSizeSuffix, font.Size
                         )
                     ),
                     name + FontStyleSuffix, font.Style);

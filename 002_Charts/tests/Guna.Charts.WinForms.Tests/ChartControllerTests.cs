@@ -38,6 +38,13 @@ public class ChartControllerTests
         Assert.Equal(expected, Call(c => c.FormatYValue(value, format)));
     }
 
+    [Fact]
+    public void EachValueOfAPointIsFormattedWithItsOwnFormat()
+    {
+        Assert.Equal("1.50, 2.0", Call(c => c.FormatXYValue("1.5", "2", "N2", "N1")));
+        Assert.Equal("S1: 1.0, 2.00, 3.000", Call(c => c.TooltipFormatXYZValue("S1", "1", "2", "3", "N1", "N2", "N3")));
+    }
+
     [Theory]
     [InlineData("Bar1", "Bar1: 2.00")]
     [InlineData("", "2")]

@@ -1,6 +1,7 @@
 using System;
 using System.Collections;
 using System.ComponentModel;
+using System.ComponentModel.Design.Serialization;
 using System.Drawing;
 using System.Globalization;
 using System.Linq;
@@ -48,9 +49,9 @@ public class ChartModelTests
             var options = new JsonObject(Send(chart, "GetConfig")).GetJsonObject(ConfigKeys.Options);
             var tooltips = options.GetJsonObject(ConfigKeys.Tooltips);
             var scales = options.GetJsonObject(ConfigKeys.Scales);
-            var normal = new object[] { "Arial", 12, "normal" };
-            Assert.Equal(new object[] { "Arial", 15, "bold" }, Font(options.GetJsonObject(ConfigKeys.Title), ConfigKeys.Font));
-            Assert.Equal(new object[] { "Arial", 12, "bold" }, Font(tooltips, ConfigKeys.TitleFont));
+            var normal = new object[] { "Arial", 9, "normal" };
+            Assert.Equal(new object[] { "Arial", 12, "bold" }, Font(options.GetJsonObject(ConfigKeys.Title), ConfigKeys.Font));
+            Assert.Equal(new object[] { "Arial", 9, "bold" }, Font(tooltips, ConfigKeys.TitleFont));
             Assert.Equal(normal, Font(tooltips, ConfigKeys.BodyFont));
             Assert.Equal(normal, Font(options.GetJsonObject(ConfigKeys.Legend).GetJsonObject(ConfigKeys.Labels), ConfigKeys.Font));
             foreach (var axes in new[] { scales.GetValue(ConfigKeys.XAxes), scales.GetValue(ConfigKeys.YAxes), options.GetValue(ConfigKeys.Scale) })
@@ -100,7 +101,28 @@ public class ChartModelTests
             chart.Title.Font.Size = 20;
 
             Assert.Equal(new[] { 1, 1 }, new[] { datasetChanges, titleChanges });
+
+            // A point inserted before the others: the points it moves up still report changes.
+            var points = ((GunaBarDataset)chart.Datasets[0]).DataPoints;
+            points.Insert(0, new LPoint { Label = "c", Y = 3 });
+            points[1].Y = 4;
+            Assert.Equal(3, datasetChanges);
         }
+
+        var labels = new ChartDataLabelsCollection();
+        int labelChanges = 0;
+        labels.Invalidated += (s, e) => labelChanges++;
+        labels.Add(new ChartDataLabels());
+        Assert.Equal(1, labelChanges);
+    }
+
+    [Fact]
+    public void TheDesignerRecreatesADatasetThroughItsOwnConstructor()
+    {
+        var descriptor = (InstanceDescriptor)new DatasetConverter().ConvertTo(null, CultureInfo.InvariantCulture, new GunaBarDataset { Label = "Bar1" }, typeof(InstanceDescriptor));
+
+        Assert.IsType<GunaBarDataset>(descriptor.Invoke());
+        Assert.False(descriptor.IsComplete);
     }
 
     public static TheoryData<TypeConverter, object, string> Settings => new TheoryData<TypeConverter, object, string>

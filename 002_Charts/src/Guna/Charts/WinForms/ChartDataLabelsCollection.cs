@@ -2,7 +2,7 @@ namespace Guna.Charts.WinForms
 {
     /// <summary>
     /// Keeps its own Invalidated handler list, separate from the one declared in
-    /// ChartElementCollectionBase.
+    /// ChartElementCollectionBase; an invalidation notifies both.
     /// </summary>
     public class ChartDataLabelsCollection : ChartElementCollectionBase<ChartDataLabels>
     {
@@ -39,8 +39,9 @@ namespace Guna.Charts.WinForms
             }
         }
 
-        protected virtual void OnInvalidated(System.EventArgs e)
+        protected override void OnInvalidated(System.EventArgs e)
         {
+            base.OnInvalidated(e);
             invalidatedHandler?.Invoke(this, e);
         }
     }

@@ -158,7 +158,8 @@ namespace Guna.Charts.WinForms
         public void SetFrom(List<T> collection)
         {
             // Clearing InnerList skips OnClear and OnClearComplete, so the later AddRange gives
-            // the only redraw signal.
+            // the only redraw signal; the removed elements are unsubscribed here instead.
+            foreach (object item in InnerList) UnregisterElement(item as IChartElement);
             if (InnerList.Count > 0)
                 InnerList.Clear();
 
@@ -167,6 +168,7 @@ namespace Guna.Charts.WinForms
 
         public void SetFrom(T[] collection)
         {
+            foreach (object item in InnerList) UnregisterElement(item as IChartElement);
             if (InnerList.Count > 0)
                 InnerList.Clear();
 
@@ -192,15 +194,7 @@ namespace Guna.Charts.WinForms
         {
             IChartElement element;
 
-            if (index < List.Count)
-            {
-                IChartElement existing = List[index] as IChartElement;
-                if (existing != null)
-                {
-                    UnregisterElement(existing);
-                }
-            }
-
+            // The element that stood at the index moves up one place and stays subscribed.
             element = value as IChartElement;
 
             if (element != null)

@@ -9,7 +9,7 @@ namespace Guna.Charts.WinForms
 {
     /// <summary>
     /// The font of a chart text. XmlValueWriter writes it as three properties, family, size and
-    /// style; the size is in points and is written 3 larger, as pixels.
+    /// style; the size is written as it is, as the page's font size.
     /// </summary>
     [TypeConverter(typeof(ChartFontConverter))]
     [Editor(typeof(ChartPropertyEditor), typeof(UITypeEditor))]

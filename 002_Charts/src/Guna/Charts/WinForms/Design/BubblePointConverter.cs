@@ -31,22 +31,26 @@ namespace Guna.Charts.WinForms.Design
             {
                 culture = CultureInfo.CurrentCulture;
             }
-            // Parts are split on the current culture's list separator joined with a further
+            // Parts are split on the given culture's list separator joined with a further
             // suffix.
-            string[] separator = new string[] { CultureInfo.CurrentCulture.TextInfo.ListSeparator + Module.DecipherText("16", "66") };
+            string[] separator = new string[] { culture.TextInfo.ListSeparator + Module.DecipherText("16", "66") };
             string[] strArray2 = str.Split(separator, StringSplitOptions.None);
             double x, y, r;
-            // Any part that fails to read as a number hands the original, untrimmed value to the
-            // standard conversion.
-            if (!double.TryParse(strArray2[0], out x))
+            // Fewer than three parts, or any part that fails to read as a number, hands the
+            // original, untrimmed value to the standard conversion.
+            if (strArray2.Length < 3)
             {
                 return base.ConvertFrom(context, culture, value);
             }
-            if (!double.TryParse(strArray2[1], out y))
+            if (!double.TryParse(strArray2[0], NumberStyles.Float | NumberStyles.AllowThousands, culture, out x))
             {
                 return base.ConvertFrom(context, culture, value);
             }
-            if (!double.TryParse(strArray2[2], out r))
+            if (!double.TryParse(strArray2[1], NumberStyles.Float | NumberStyles.AllowThousands, culture, out y))
+            {
+                return base.ConvertFrom(context, culture, value);
+            }
+            if (!double.TryParse(strArray2[2], NumberStyles.Float | NumberStyles.AllowThousands, culture, out r))
             {
                 return base.ConvertFrom(context, culture, value);
             }

@@ -96,9 +96,9 @@ namespace Guna.Charts.WinForms.Design
 
         string IChartController.FormatXYZValue(string x, string y, string z, string xFormat, string yFormat, string zFormat)
         {
-            x = FormatValue(x, yFormat);
+            x = FormatValue(x, xFormat);
             y = FormatValue(y, yFormat);
-            z = FormatValue(z, yFormat);
+            z = FormatValue(z, zFormat);
 
             return x + ", " + y + ", " + z;
         }
@@ -172,7 +172,7 @@ namespace Guna.Charts.WinForms.Design
         {
             if (chart.Tooltips != null)
             {
-                x = FormatValue(x, yFormat);
+                x = FormatValue(x, xFormat);
                 y = FormatValue(y, yFormat);
             }
 
@@ -243,8 +243,9 @@ namespace Guna.Charts.WinForms.Design
             }
 
             // Clamping to the range 0 to 1 means a call made during an update only schedules one
-            // further pass; it does not add to a growing backlog.
-            queueCount++;
+            // further pass; it does not add to a growing backlog. The worker takes passes off the
+            // count from its own thread, so both sides change it atomically.
+            Interlocked.Increment(ref queueCount);
 
             if (queueCount > 1)
             {
@@ -267,13 +268,16 @@ namespace Guna.Charts.WinForms.Design
             // the queue count, which that worker picks up.
             if (!isUpdating)
             {
+                // Set before the worker starts, so a second call made before it runs starts no
+                // second worker.
+                isUpdating = true;
+
                 Task.Factory.StartNew(() =>
                 {
-                    isUpdating = true;
-
                     // The queue count is capped at 1 by UpdateAsync, so any number of calls made
-                    // while a pass runs collapse into at most one more pass; the loop ends once a
-                    // pass brings the count back to zero.
+                    // while a pass runs collapse into at most one more pass; each pass takes its
+                    // request off the count before it reads the chart, and the loop ends once no
+                    // call has come since.
                     while (queueCount != 0)
                     {
                         try
@@ -282,6 +286,8 @@ namespace Guna.Charts.WinForms.Design
                             // sends their combined state instead of one pass per change.
                             Thread.Sleep(300);
 
+                            Interlocked.Decrement(ref queueCount);
+
                             var data = GetData();
                             var config = GetConfig();
 
@@ -289,8 +295,6 @@ namespace Guna.Charts.WinForms.Design
 
                             data.Clear();
                             config.Clear();
-
-                            queueCount--;
                         }
                         catch
                         {
@@ -433,6 +437,10 @@ namespace Guna.Charts.WinForms.Design
             {
                 throw new Exception("Failed to export the chart image: " + ex.Message);
             }
+            finally
+            {
+                image.Dispose();
+            }
         }
         public void Export()
         {
@@ -444,9 +452,10 @@ namespace Guna.Charts.WinForms.Design
                 throw new ArgumentNullException("image", "Cannot export chart image as it is not available.");
             }
 
+            using (image)
             using (var sfd = new SaveFileDialog())
             {
-                // The filter index is 1-based, so 1 selects PNG.
+                // The filter index is 1-based, so 1 selects PNG and 2 JPEG.
                 sfd.Filter = "PNG Files|*.png|JPEG Files|*.jpg|All Files|*.*";
                 sfd.FilterIndex = 1;
                 sfd.RestoreDirectory = true;
@@ -457,7 +466,7 @@ namespace Guna.Charts.WinForms.Design
                     {
                         filename = sfd.FileName;
 
-                        image.Save(filename, ImageFormat.Png);
+                        image.Save(filename, sfd.FilterIndex == 2 ? ImageFormat.Jpeg : ImageFormat.Png);
                     }
                     catch (Exception ex)
                     {
@@ -484,6 +493,10 @@ namespace Guna.Charts.WinForms.Design
             {
                 throw new Exception("Failed to export the chart image: " + ex.Message);
             }
+            finally
+            {
+                image.Dispose();
+            }
         }
 
         /// <summary>
@@ -503,27 +516,28 @@ namespace Guna.Charts.WinForms.Design
 
                 Image img;
 
+                // The stream stays open while the image is drawn: GDI+ reads it again then.
                 using (var stream = new System.IO.MemoryStream(Convert.FromBase64String(base64Img)))
                 {
                     img = Image.FromStream(stream);
+
+                    var bmp = new Bitmap(chart.Width, chart.Height);
+                    var graphics = Graphics.FromImage(bmp);
+
+                    graphics.Clear(chart.BackColor);
+                    graphics.SmoothingMode = SmoothingMode.AntiAlias;
+                    graphics.PixelOffsetMode = PixelOffsetMode.HighQuality;
+                    graphics.CompositingQuality = CompositingQuality.GammaCorrected;
+
+                    graphics.DrawImage(img, new PointF(5, 5));
+
+                    img.Dispose();
+                    graphics.Dispose();
+
+                    base64Img = "";
+
+                    return bmp;
                 }
-
-                var bmp = new Bitmap(chart.Width, chart.Height);
-                var graphics = Graphics.FromImage(bmp);
-
-                graphics.Clear(chart.BackColor);
-                graphics.SmoothingMode = SmoothingMode.AntiAlias;
-                graphics.PixelOffsetMode = PixelOffsetMode.HighQuality;
-                graphics.CompositingQuality = CompositingQuality.GammaCorrected;
-
-                graphics.DrawImage(img, new PointF(5, 5));
-
-                img.Dispose();
-                graphics.Dispose();
-
-                base64Img = "";
-
-                return bmp;
             }
             catch
             {

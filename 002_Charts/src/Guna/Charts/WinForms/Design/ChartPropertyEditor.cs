@@ -50,6 +50,8 @@ namespace Guna.Charts.WinForms.Design
                     // edited in place.
                     if (value is Palettes)
                         value = Palettes.TryParse((Palettes)grid.SelectedObject);
+
+                    form.Dispose();
                 }
             }
 

@@ -17,7 +17,7 @@ namespace Guna.Charts.WinForms.Design
         }
 
         /// <summary>
-        /// Every dataset is serialized as a call to a parameterless constructor of IGunaDataset
+        /// Every dataset is serialized as a call to the parameterless constructor of its own type
         /// with no arguments, so no property values are carried in the descriptor itself.
         /// </summary>
         public override object ConvertTo
@@ -25,7 +25,7 @@ namespace Guna.Charts.WinForms.Design
         {
             // GetConstructor returns null when the type has no public parameterless constructor.
             if (destType == typeof(System.ComponentModel.Design.Serialization.InstanceDescriptor))
-                return new System.ComponentModel.Design.Serialization.InstanceDescriptor(typeof(Guna.Charts.Interfaces.IGunaDataset).GetConstructor(new Type[0]), null, false);
+                return new System.ComponentModel.Design.Serialization.InstanceDescriptor(value.GetType().GetConstructor(new Type[0]), null, false);
 
             return base.ConvertTo(context, info, value, destType);
         }
