@@ -9,11 +9,12 @@ using Xunit;
 
 public class ChartControllerTests
 {
-    // The page's format callbacks, as the page calls them, with the current culture invariant.
-    private static string Call(Func<IChartController, string> callback)
+    // The page's format callbacks, as the page calls them, with the current culture invariant
+    // unless another is named.
+    private static string Call(Func<IChartController, string> callback, string cultureName = "")
     {
         var culture = CultureInfo.CurrentCulture;
-        CultureInfo.CurrentCulture = CultureInfo.InvariantCulture;
+        CultureInfo.CurrentCulture = CultureInfo.GetCultureInfo(cultureName);
         try
         {
             using (var chart = new GunaChart())
@@ -36,6 +37,12 @@ public class ChartControllerTests
     public void ValuesAreFormattedByNumericOrCompositeFormat(string value, string format, string expected)
     {
         Assert.Equal(expected, Call(c => c.FormatYValue(value, format)));
+    }
+
+    [Fact]
+    public void ValuesAsThePageSendsThemAreReadTheSameInACultureWithADecimalComma()
+    {
+        Assert.Equal("1.234,50", Call(c => c.FormatYValue("1234.5", "N2"), "de-DE"));
     }
 
     [Fact]

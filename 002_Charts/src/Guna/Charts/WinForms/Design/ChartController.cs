@@ -4,6 +4,7 @@ using System;
 using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Drawing.Imaging;
+using System.Globalization;
 using System.IO;
 using System.Runtime.InteropServices;
 using System.Security.Permissions;
@@ -145,9 +146,9 @@ namespace Guna.Charts.WinForms.Design
         {
             try
             {
-                // Parsing and formatting use the current culture, so the decimal separator the
-                // page sends must match it.
-                var number = double.Parse(value);
+                // The page sends numbers as script writes them, with a dot; formatting uses the
+                // current culture.
+                var number = double.Parse(value, CultureInfo.InvariantCulture);
 
                 if (!format.Contains("{"))
                 {
@@ -366,15 +367,14 @@ namespace Guna.Charts.WinForms.Design
         internal void InitializeAsync()
         {
             // Guards against starting a second page load while one is in progress; isInitializing
-            // is set inside the task, so two calls made close together can both pass.
+            // is set before the task starts, so of two calls made close together only one passes.
             if (isInitializing)
             {
                 return;
             }
+            isInitializing = true;
             Task.Factory.StartNew(() =>
             {
-                isInitializing = true;
-
                 string src = ChartUtils.DecompressText(Resources.core);
                 Initialize(src);
                 src = null;
