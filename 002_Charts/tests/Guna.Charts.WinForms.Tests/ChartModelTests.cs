@@ -19,10 +19,10 @@ public class ChartModelTests
     private static string Send(GunaChart chart, string part) =>
         typeof(ChartController).GetMethod(part, BindingFlags.NonPublic | BindingFlags.Instance).Invoke(new ChartController(chart), null).ToString();
 
-    // The family, size and style that XmlValueWriter writes for a font under the given name.
+    // The family, size and style that JsonWriter writes for a font under the given name.
     private static object[] Font(JsonObject owner, string name) =>
         new[] { "FontFamilySuffix", "FontSizeSuffix", "FontStyleSuffix" }
-            .Select(f => owner.GetValue(name + typeof(XmlValueWriter).GetField(f, BindingFlags.NonPublic | BindingFlags.Static).GetValue(null)))
+            .Select(f => owner.GetValue(name + typeof(JsonWriter).GetField(f, BindingFlags.NonPublic | BindingFlags.Static).GetValue(null)))
             .ToArray();
 
     // The value as AppendValue writes it, read back from an object that must parse.

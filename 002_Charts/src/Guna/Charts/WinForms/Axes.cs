@@ -4,7 +4,7 @@ namespace Guna.Charts.WinForms
 {
     /// <summary>
     /// An axis of the chart: its grid lines, its ticks and, on a radial axis, its point labels.
-    /// XmlValueWriter writes it inside brackets, as an array of one axis.
+    /// JsonWriter writes it inside brackets, as an array of one axis.
     /// </summary>
     public class Axes : ChartElement, IGunaChartObject
     {

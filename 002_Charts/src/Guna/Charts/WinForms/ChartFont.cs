@@ -8,7 +8,7 @@ using Guna.Charts.WinForms.Design;
 namespace Guna.Charts.WinForms
 {
     /// <summary>
-    /// The font of a chart text. XmlValueWriter writes it as three properties, family, size and
+    /// The font of a chart text. JsonWriter writes it as three properties, family, size and
     /// style; the size is written as it is, as the page's font size.
     /// </summary>
     [TypeConverter(typeof(ChartFontConverter))]

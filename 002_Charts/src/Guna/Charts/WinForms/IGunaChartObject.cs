@@ -4,7 +4,7 @@ namespace Guna.Charts.WinForms
 {
     /// <summary>
     /// A part of the chart that writes itself into the configuration or data through
-    /// XmlValueWriter.
+    /// JsonWriter.
     /// </summary>
     public interface IGunaChartObject
     {

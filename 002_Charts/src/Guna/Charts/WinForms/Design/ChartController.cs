@@ -182,7 +182,7 @@ namespace Guna.Charts.WinForms.Design
 
         public void SetBackColor(Color color)
         {
-            InvokeScript("setAttribute", new object[] { "body", "style", "background-color:" + XmlValueWriter.ColorToHex(color) });
+            InvokeScript("setAttribute", new object[] { "body", "style", "background-color:" + JsonWriter.ColorToHex(color) });
         }
 
         /// <summary>
@@ -319,9 +319,9 @@ namespace Guna.Charts.WinForms.Design
         {
             var sb = new StringBuilder();
 
-            if (XmlValueWriter.IsInitialized)
+            if (JsonWriter.IsInitialized)
             {
-                XmlValueWriter.EndObject(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.BeginObject(sb), ConfigKeys.Datasets, chart.Datasets)), ConfigKeys.Labels, new string[0])), ConfigKeys.Palettes, chart.PaletteCustomColors));
+                JsonWriter.EndObject(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.BeginObject(sb), ConfigKeys.Datasets, chart.Datasets)), ConfigKeys.Labels, new string[0])), ConfigKeys.Palettes, chart.PaletteCustomColors));
             }
 
             return sb;
@@ -335,16 +335,16 @@ namespace Guna.Charts.WinForms.Design
         {
             var sb = new StringBuilder();
 
-            if (XmlValueWriter.IsInitialized)
+            if (JsonWriter.IsInitialized)
             {
-                XmlValueWriter.EndObject(XmlValueWriter.EndObject(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.EndObject(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.BeginObject(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.AppendSeparator(XmlValueWriter.AppendProperty(XmlValueWriter.BeginObject(XmlValueWriter.BeginObject(sb), ConfigKeys.Options), ConfigKeys.Responsive, true)), ConfigKeys.MaintainAspectRatio, false)), ConfigKeys.Tooltips, chart.Tooltips)), ConfigKeys.Animation, chart.Animation)), ConfigKeys.Legend, chart.Legend)), ConfigKeys.Title, chart.Title)), ConfigKeys.Scales), ConfigKeys.XAxes, chart.XAxes)), ConfigKeys.YAxes, chart.YAxes))), ConfigKeys.Zoom, chart.Zoom)), ConfigKeys.Scale, chart.ZAxes)));
+                JsonWriter.EndObject(JsonWriter.EndObject(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.EndObject(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.BeginObject(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.BeginObject(JsonWriter.BeginObject(sb), ConfigKeys.Options), ConfigKeys.Responsive, true)), ConfigKeys.MaintainAspectRatio, false)), ConfigKeys.Tooltips, chart.Tooltips)), ConfigKeys.Animation, chart.Animation)), ConfigKeys.Legend, chart.Legend)), ConfigKeys.Title, chart.Title)), ConfigKeys.Scales), ConfigKeys.XAxes, chart.XAxes)), ConfigKeys.YAxes, chart.YAxes))), ConfigKeys.Zoom, chart.Zoom)), ConfigKeys.Scale, chart.ZAxes)));
             }
 
             return sb;
         }
         private void Update(string configJson, string dataJson)
         {
-            if (!XmlValueWriter.IsInitialized)
+            if (!JsonWriter.IsInitialized)
             {
                 return;
             }

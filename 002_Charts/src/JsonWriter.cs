@@ -7,7 +7,7 @@ using System.Text;
 using System.Linq;
 using System.Xml;
 
-internal static class XmlValueWriter
+internal static class JsonWriter
 {
     internal static bool IsInitialized = false;
     static string FontFamilySuffix;
@@ -15,7 +15,7 @@ internal static class XmlValueWriter
     static string FontStyleSuffix;
     static Random random;
 
-    static XmlValueWriter()
+    static JsonWriter()
     {
         FontFamilySuffix = Module.DecipherText("76535F5E544D", "0020582F2D4C");
         FontSizeSuffix = Module.DecipherText("665D4251", "15284F23");
