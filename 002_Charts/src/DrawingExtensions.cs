@@ -105,9 +105,9 @@ internal static class DrawingExtensions
     /// </summary>  
     /// <param name="rect">The 'source' <see cref="RectangleF"/> to use to build the <see cref="GraphicsPath"/>.</param>  
     /// <param name="percent">A <see cref="float"/> value used to calculate the <see cref="GraphicsPath"/>'s corner arcs.</param>  
-    /// <param name="roundedType">A <see cref="HashMode"/> value specifying how the corner values are interpreted.</param>
+    /// <param name="roundedType">A <see cref="CornerRadiusMode"/> value specifying how the corner values are interpreted.</param>
     /// <returns>A <see cref="GraphicsPath"/></returns> 
-    internal static GraphicsPath CreateRoundedRectanglePath(RectangleF rect, float percent, HashMode roundedType = HashMode.Standard)
+    internal static GraphicsPath CreateRoundedRectanglePath(RectangleF rect, float percent, CornerRadiusMode roundedType = CornerRadiusMode.Standard)
     {
       return CreateRoundedRectanglePath(rect, percent, percent, percent, percent, roundedType);
     }
@@ -122,10 +122,10 @@ internal static class DrawingExtensions
     /// <param name="topRightCornerPercent">A <see cref="float"/> value used to calculate the <see cref="GraphicsPath"/>'s top-right corner arc.</param>
     /// <param name="bottomLeftCornerPercent">A <see cref="float"/> value used to calculate the <see cref="GraphicsPath"/>'s bottom-left corner arc.</param>
     /// <param name="bottomRightCornerPercent">A <see cref="float"/> value used to calculate the <see cref="GraphicsPath"/>'s bottom-right corner arc.</param>
-    /// <param name="roundedType">A <see cref="HashMode"/> value specifying how the corner values are interpreted.
-    /// With <see cref="HashMode.Extended"/> they are percentages of the shorter side; otherwise they are arc sizes.</param>
+    /// <param name="roundedType">A <see cref="CornerRadiusMode"/> value specifying how the corner values are interpreted.
+    /// With <see cref="CornerRadiusMode.Extended"/> they are percentages of the shorter side; otherwise they are arc sizes.</param>
     /// <returns>A <see cref="GraphicsPath"/></returns>
-    internal static GraphicsPath CreateRoundedRectanglePath(RectangleF rect, float topLeftCornerPercent, float topRightCornerPercent, float bottomLeftCornerPercent, float bottomRightCornerPercent, HashMode roundedType = HashMode.Standard)
+    internal static GraphicsPath CreateRoundedRectanglePath(RectangleF rect, float topLeftCornerPercent, float topRightCornerPercent, float bottomLeftCornerPercent, float bottomRightCornerPercent, CornerRadiusMode roundedType = CornerRadiusMode.Standard)
     {
         // -1 marks "the corners differ". It can never equal 0 or pass the >= 100 and > 0 tests, so
         // mixed corners always skip the ellipse and plain-rectangle shortcuts.
@@ -139,7 +139,7 @@ internal static class DrawingExtensions
             percent = topLeftCornerPercent;
         }
 
-        if (roundedType == HashMode.Extended)
+        if (roundedType == CornerRadiusMode.Extended)
         {
             // In Extended mode the value is a percentage, so 100 or more on a square means full
             // rounding. A non-square rectangle never becomes an ellipse, whatever the value.
@@ -174,7 +174,7 @@ internal static class DrawingExtensions
         // past the rectangle.
         float size = rect.Height < rect.Width ? rect.Height : rect.Width;
 
-        if (roundedType == HashMode.Extended)
+        if (roundedType == CornerRadiusMode.Extended)
         {
             // The percentage is clamped to 0..100 and applied to the shorter side, then kept
             // between 2 and size - 2. Example: 25% of an 80-unit side gives a 20-unit arc. On a
@@ -230,8 +230,8 @@ internal static class DrawingExtensions
     /// <summary>
     /// Fills and outlines a rounded rectangle using the specified <see cref="Brush"/> and <see cref="Pen"/> values.
     /// </summary>
-    /// <param name="percent">The corner value passed to <see cref="CreateRoundedRectanglePath(RectangleF, float, float, float, float, HashMode)"/>.</param>
-    internal static void PaintRoundedRectangle(this Graphics graphics, Brush fill, Pen border, int percent, HashMode roundedType, RectangleF rect)
+    /// <param name="percent">The corner value passed to <see cref="CreateRoundedRectanglePath(RectangleF, float, float, float, float, CornerRadiusMode)"/>.</param>
+    internal static void PaintRoundedRectangle(this Graphics graphics, Brush fill, Pen border, int percent, CornerRadiusMode roundedType, RectangleF rect)
     {
         float penWidthHalf = 0f;
 

@@ -137,7 +137,7 @@ internal class ThemedButton : System.Windows.Forms.Button
 			SolidBrush solidBrush = new SolidBrush(color);
 			try
 			{
-				DrawingExtensions.PaintRoundedRectangle(graphics, solidBrush, pen, radius, HashMode.Standard, this.ClientRectangle);
+				DrawingExtensions.PaintRoundedRectangle(graphics, solidBrush, pen, radius, CornerRadiusMode.Standard, this.ClientRectangle);
 			}
 			finally
 			{

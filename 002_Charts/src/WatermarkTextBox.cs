@@ -105,7 +105,7 @@ internal class WatermarkTextBox : UserControl
 			SolidBrush solidBrush = new SolidBrush(BackColor);
 			try
 			{
-				DrawingExtensions.PaintRoundedRectangle(graphics, solidBrush, pen, width, HashMode.Standard, this.ClientRectangle);
+				DrawingExtensions.PaintRoundedRectangle(graphics, solidBrush, pen, width, CornerRadiusMode.Standard, this.ClientRectangle);
 			}
 			finally
 			{

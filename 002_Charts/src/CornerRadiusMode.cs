@@ -1,4 +1,4 @@
-internal enum HashMode
+internal enum CornerRadiusMode
 {
 	Standard = 0,
 	Extended = 1
