@@ -488,7 +488,7 @@ internal class LicenseForm : LicensingForm
 		// 
 		this.bannerPictureBox.BackColor = Color.White;
 		this.bannerPictureBox.Dock = DockStyle.Bottom;
-		this.bannerPictureBox.Image = Guna.Charts.Properties.Resources.m_h;
+		this.bannerPictureBox.Image = Guna.Charts.Properties.Resources.Banner;
 		this.bannerPictureBox.Location = new Point(0, 150);
 		this.bannerPictureBox.Margin = new Padding(4);
 		this.bannerPictureBox.Name = Module.DecipherText("5646464252", "2534473024");

@@ -248,7 +248,7 @@ partial class MainForm
 		// 
 		this.bannerPictureBox.BackColor = System.Drawing.Color.White;
 		this.bannerPictureBox.Dock = System.Windows.Forms.DockStyle.Bottom;
-		this.bannerPictureBox.Image = global::Guna.Charts.Properties.Resources.m_h;
+		this.bannerPictureBox.Image = global::Guna.Charts.Properties.Resources.Banner;
 		this.bannerPictureBox.Location = new System.Drawing.Point(0, 150);
 		this.bannerPictureBox.Margin = new System.Windows.Forms.Padding(4);
 		this.bannerPictureBox.Name = Module.DecipherText("5646464252", "2534473024");

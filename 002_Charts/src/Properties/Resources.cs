@@ -25,7 +25,7 @@ namespace Guna.Charts.Properties
         /// <summary>
         /// A blank placeholder banner.
         /// </summary>
-        internal static Bitmap m_h
+        internal static Bitmap Banner
         {
             get { return new Bitmap(1, 1); }
         }
