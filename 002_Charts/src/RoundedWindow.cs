@@ -42,11 +42,11 @@ internal class RoundedWindow : NativeWindow
     /// If the form has no handle yet, attachment waits for HandleCreated; otherwise the existing
     /// handle is used at once.
     /// </summary>
-    public RoundedWindow(Form control)
+    public RoundedWindow(Form form)
     {
         _roundingEnabled = true;
         HandleCreatedContext context = new HandleCreatedContext();
-        context.Form = control;
+        context.Form = form;
         context.Owner = this;
         if (!context.Form.IsHandleCreated)
             context.Form.HandleCreated += new EventHandler(context.OnHandleCreated);

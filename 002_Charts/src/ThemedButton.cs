@@ -125,12 +125,12 @@ internal class ThemedButton : System.Windows.Forms.Button
 		Pen pen;
 		if (!this.Focused)
 		{
-			pen = new Pen(color, (float)((!this.UseThickBorder) ? 0 : 1));
+			pen = new Pen(color, (!this.UseThickBorder) ? 0 : 1);
 		}
 		else
 		{
 			// A focused button gets a border darkened toward black by 80.
-			pen = new Pen(DrawingExtensions.InterpolateColor(color, Color.Black, 80.0, true), (float)((!this.UseThickBorder) ? 0 : 1));
+			pen = new Pen(DrawingExtensions.InterpolateColor(color, Color.Black, 80.0, true), (!this.UseThickBorder) ? 0 : 1);
 		}
 		try
 		{

@@ -11,7 +11,7 @@ internal class WatermarkTextBox : UserControl
 
 	private WatermarkTextBox.CueBannerWindow underlyingTextBox;
 
-	private bool parentHasFocus;
+	private bool isHovered;
 	private IContainer components;
 
 	private TextBox txtBox;
@@ -63,14 +63,14 @@ internal class WatermarkTextBox : UserControl
 
 	protected override void OnMouseLeave(EventArgs e)
 	{
-		parentHasFocus = false;
+		isHovered = false;
 		Invalidate();
 		base.OnMouseLeave(e);
 	}
 
 	protected override void OnMouseEnter(EventArgs e)
 	{
-		parentHasFocus = true;
+		isHovered = true;
 		Invalidate();
 		base.OnMouseEnter(e);
 	}
@@ -95,23 +95,23 @@ internal class WatermarkTextBox : UserControl
 		graphics.Clear((Parent != null) ? Parent.BackColor : BackColor);
 		txtBox.BackColor = BackColor;
 		txtBox.ForeColor = ForeColor;
-		int width = 7;
+		int radius = 7;
         // The focus colour is used both when the inner box has focus and while the pointer is over
-        // the control, because parentHasFocus is set by mouse enter and leave.
-        System.Drawing.Color borderColor = (txtBox.Focused || parentHasFocus) ? borderFocusColor : this.borderColor;
-        Pen pen = new System.Drawing.Pen(DrawingExtensions.InterpolateColor(borderColor, Color.Black, 5d, true), 1f);
+        // the control, because isHovered is set by mouse enter and leave.
+        System.Drawing.Color color = (txtBox.Focused || isHovered) ? borderFocusColor : this.borderColor;
+        Pen pen = new System.Drawing.Pen(DrawingExtensions.InterpolateColor(color, Color.Black, 5d, true), 1f);
 		try
 		{
 			SolidBrush solidBrush = new SolidBrush(BackColor);
 			try
 			{
-				DrawingExtensions.PaintRoundedRectangle(graphics, solidBrush, pen, width, CornerRadiusMode.Standard, this.ClientRectangle);
+				DrawingExtensions.PaintRoundedRectangle(graphics, solidBrush, pen, radius, CornerRadiusMode.Standard, this.ClientRectangle);
 			}
 			finally
 			{
 				if (solidBrush != null)
 				{
-					((IDisposable)solidBrush).Dispose();
+					solidBrush.Dispose();
 				}
 			}
 		}
@@ -119,7 +119,7 @@ internal class WatermarkTextBox : UserControl
 		{
 			if (pen != null)
 			{
-				((IDisposable)pen).Dispose();
+				pen.Dispose();
 			}
 		}
 		// The inner box is kept in step with this control's Enabled state on every paint rather
@@ -359,7 +359,7 @@ internal class WatermarkTextBox : UserControl
 			textbox.HandleCreated += new EventHandler(TextBox_HandleCreated);
 		}
 
-		private void Recall()
+		private void InvalidateTextBox()
 		{
 			if (textBox != null)
 			{
@@ -378,7 +378,7 @@ internal class WatermarkTextBox : UserControl
 				if (cueText != value)
 				{
 					cueText = value;
-					Recall();
+					InvalidateTextBox();
 				}
 			}
 		}
@@ -394,7 +394,7 @@ internal class WatermarkTextBox : UserControl
 				if (cueColor != value)
 				{
 					cueColor = value;
-					Recall();
+					InvalidateTextBox();
 				}
 			}
 		}
