@@ -105,7 +105,6 @@ internal sealed class BrowserRegistrySettings
 			{
 				registryKey = rootKey.CreateSubKey(BrowserRegistrySettings.BrowserEmulationKey, RegistryKeyPermissionCheck.ReadWriteSubTree);
 			}
-			RegistryKey openedKey = registryKey;
 			try
 			{
 				// The value name is the running executable's name, e.g. process "App" gives
@@ -114,9 +113,9 @@ internal sealed class BrowserRegistrySettings
 			}
 			finally
 			{
-				if (openedKey != null)
+				if (registryKey != null)
 				{
-					openedKey.Dispose();
+					registryKey.Dispose();
 				}
 			}
 		}
@@ -138,7 +137,6 @@ internal sealed class BrowserRegistrySettings
 			{
 				registryKey = rootKey.CreateSubKey(BrowserRegistrySettings.ObjectCachingKey, RegistryKeyPermissionCheck.ReadWriteSubTree);
 			}
-			RegistryKey openedKey = registryKey;
 			try
 			{
 				// DWORD 1 turns caching on, 0 turns it off.
@@ -146,9 +144,9 @@ internal sealed class BrowserRegistrySettings
 			}
 			finally
 			{
-				if (openedKey != null)
+				if (registryKey != null)
 				{
-					openedKey.Dispose();
+					registryKey.Dispose();
 				}
 			}
 		}

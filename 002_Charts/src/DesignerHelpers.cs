@@ -47,17 +47,17 @@ internal static class DesignerHelpers
     internal static void SetPropertyInTransaction(IComponent targetObject, string propertyName, object value)
     {
         IComponentChangeService changeService = GetComponentChangeService(targetObject);
-        PropertyDescriptor propertyValue = GetProperty(targetObject, propertyName);
+        PropertyDescriptor property = GetProperty(targetObject, propertyName);
         // The transaction groups the change into one undo unit.
         DesignerTransaction transaction = GetDesignerHost(targetObject).CreateTransaction();
 
         try
         {
             // Announced before the write so the designer can record the old state for undo.
-            changeService.OnComponentChanging(targetObject, propertyValue);
-            propertyValue.SetValue(targetObject, value);
+            changeService.OnComponentChanging(targetObject, property);
+            property.SetValue(targetObject, value);
             // Old and new values are passed as null, so listeners learn only which member changed.
-            changeService.OnComponentChanged(targetObject, propertyValue, null, null);
+            changeService.OnComponentChanged(targetObject, property, null, null);
             transaction.Commit();
             // Cleared after Commit so the finally block cancels only a transaction that did not
             // complete.
@@ -82,16 +82,16 @@ internal static class DesignerHelpers
     /// <param name="value">New property value for changing.</param>
     internal static void SetPropertyValue(object targetObject, string propertyName, object value)
     {
-        PropertyDescriptor propertyValue = TypeDescriptor.GetProperties(targetObject)[propertyName];
+        PropertyDescriptor property = TypeDescriptor.GetProperties(targetObject)[propertyName];
 
-        if (propertyValue == null)
+        if (property == null)
         {
             throw new ArgumentException("Matching " + propertyName + " property not found!", propertyName);
         }
         else
         {
             // Writes directly, with no transaction and no component change notification.
-            propertyValue.SetValue(targetObject, value);
+            property.SetValue(targetObject, value);
         }
     }
 }
