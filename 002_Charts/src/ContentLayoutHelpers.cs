@@ -22,13 +22,13 @@ internal static class ContentLayoutHelpers
     private static readonly ContentAlignment AnyCenter;
     private static readonly ContentAlignment AnyMiddle;
     /// <summary>
-    /// These three masks hold the top row, the middle row and the bottom row of ContentAlignment,
-    /// whatever their names say. MirrorForRightToLeft relies on that row grouping, so a mask must
-    /// keep exactly the values assigned below.
+    /// These three masks hold the top row, the middle row and the bottom row of ContentAlignment.
+    /// MirrorForRightToLeft relies on that row grouping, so a mask must keep exactly the values
+    /// assigned below.
     /// </summary>
-    internal static readonly ContentAlignment LeftMask;
-    internal static readonly ContentAlignment BottomMaskAlt;
-    internal static readonly ContentAlignment TopMask;
+    internal static readonly ContentAlignment TopRowMask;
+    internal static readonly ContentAlignment MiddleRowMask;
+    internal static readonly ContentAlignment BottomRowMask;
 
     static ContentLayoutHelpers()
     {
@@ -41,9 +41,9 @@ internal static class ContentLayoutHelpers
       AnyBottom = ContentAlignment.BottomLeft | ContentAlignment.BottomCenter | ContentAlignment.BottomRight;
       AnyCenter = ContentAlignment.TopCenter | ContentAlignment.MiddleCenter | ContentAlignment.BottomCenter;
       AnyMiddle = ContentAlignment.MiddleLeft | ContentAlignment.MiddleCenter | ContentAlignment.MiddleRight;
-      LeftMask = ContentAlignment.TopLeft | ContentAlignment.TopCenter | ContentAlignment.TopRight;
-      BottomMaskAlt = ContentAlignment.MiddleLeft | ContentAlignment.MiddleCenter | ContentAlignment.MiddleRight;
-      TopMask = ContentAlignment.BottomLeft | ContentAlignment.BottomCenter | ContentAlignment.BottomRight;
+      TopRowMask = ContentAlignment.TopLeft | ContentAlignment.TopCenter | ContentAlignment.TopRight;
+      MiddleRowMask = ContentAlignment.MiddleLeft | ContentAlignment.MiddleCenter | ContentAlignment.MiddleRight;
+      BottomRowMask = ContentAlignment.BottomLeft | ContentAlignment.BottomCenter | ContentAlignment.BottomRight;
     }
 
     /// <summary>
@@ -690,7 +690,7 @@ internal static class ContentLayoutHelpers
             CreateStringFormat(alignment, RightToLeft.No, false, false, true))
           {
             measured =
-              graphics.MeasureString(text, font, (SizeF) MaxSize, format);
+              graphics.MeasureString(text, font, MaxSize, format);
           }
         }
 
@@ -1007,7 +1007,7 @@ internal static class ContentLayoutHelpers
       return result;
     }
 
-    public static TextImageRelation NormalizeRelation(
+    public static TextImageRelation GetOppositeRelation(
       TextImageRelation relation)
     {
       // TextImageRelation shares bit values with AnchorStyles, which is what lets this cast flip
@@ -1938,7 +1938,7 @@ internal static class ContentLayoutHelpers
     {
       if (rightToLeft == RightToLeft.Yes)
       {
-        if ((alignment & LeftMask) != 0)
+        if ((alignment & TopRowMask) != 0)
         {
           if (alignment == ContentAlignment.TopLeft)
           {
@@ -1950,7 +1950,7 @@ internal static class ContentLayoutHelpers
             return ContentAlignment.TopLeft;
           }
         }
-        else if ((alignment & BottomMaskAlt) != 0)
+        else if ((alignment & MiddleRowMask) != 0)
         {
           if (alignment == ContentAlignment.MiddleLeft)
           {
@@ -1962,7 +1962,7 @@ internal static class ContentLayoutHelpers
             return ContentAlignment.MiddleLeft;
           }
         }
-        else if ((alignment & TopMask) != 0)
+        else if ((alignment & BottomRowMask) != 0)
         {
           if (alignment == ContentAlignment.BottomLeft)
           {

@@ -201,8 +201,7 @@ internal static class DrawingExtensions
         // can dispose.
         if (rect.IsEmpty)
         {
-            SizeF sz = rect.Size;
-            if (sz.Width <= 0f || sz.Height <= 0f)
+            if (rect.Width <= 0f || rect.Height <= 0f)
             {
                 return gp;
             }
@@ -576,9 +575,7 @@ internal static class DrawingExtensions
         {
             if (!char.IsLower(val[0]))
             {
-                char lower;
-                lower = char.ToLower(val[0]);
-                return lower.ToString() + val.Substring(1);
+                return char.ToLower(val[0]).ToString() + val.Substring(1);
             }
         }
         return val;
@@ -672,9 +669,7 @@ internal static class DrawingExtensions
             SizeF size = SizeF.Empty;
             // A Graphics is created from the control only for this measurement and is disposed by
             // the using block. The control must therefore have a handle that can supply one.
-            Graphics newGraphics = control.CreateGraphics();
-
-            using (newGraphics)
+            using (Graphics newGraphics = control.CreateGraphics())
             {
                 using (StringFormat sf = CreateStringFormat(textAlign, RightToLeft.No, false, false, true))
                 {
@@ -866,37 +861,37 @@ internal static class DrawingExtensions
         }
     }
 
-    public static Size SubtractTextImageSize(Size bounds, Size imageRect, TextImageRelation relation)
+    public static Size SubtractTextImageSize(Size bounds, Size imageSize, TextImageRelation relation)
     {
         // The bool passed here is true for the above/below relations. The overload then subtracts
         // the image height in that case, and the image width otherwise.
-        return SubtractTextImageSize(bounds, imageRect, IsHorizontalRelation(relation));
+        return SubtractTextImageSize(bounds, imageSize, IsVerticalRelation(relation));
     }
 
-    public static Size SubtractTextImageSize(Size bounds, Size imageRect, bool vertical)
+    public static Size SubtractTextImageSize(Size bounds, Size imageSize, bool vertical)
     {
         if (vertical)
         {
             // The result is not limited to zero, so an image larger than the bounds yields a
             // negative size.
-            bounds.Height -= imageRect.Height;
+            bounds.Height -= imageSize.Height;
         }
         else
         {
-            bounds.Width -= imageRect.Width;
+            bounds.Width -= imageSize.Width;
         }
 
         return bounds;
     }
 
-    public static bool IsHorizontalRelation(TextImageRelation relation)
+    public static bool IsVerticalRelation(TextImageRelation relation)
     {
         // True for ImageAboveText and TextAboveImage. Any combination that includes one of these
         // also counts.
         return (relation & (TextImageRelation.ImageAboveText | TextImageRelation.TextAboveImage)) != 0;
     }
 
-    public static bool IsVerticalRelation(TextImageRelation relation)
+    public static bool IsHorizontalRelation(TextImageRelation relation)
     {
         return (relation & (TextImageRelation.ImageBeforeText | TextImageRelation.TextBeforeImage)) != 0;
     }
@@ -1220,7 +1215,7 @@ internal static class DrawingExtensions
     {
         // Example: Y 10, Height 100 and an object 20 high give 10 + 50 - 10 = 50. An object taller
         // than the rectangle gives a top above r.Y.
-        return r.Y + ((float)r.Height / 2 - (float)height / 2);
+        return r.Y + (r.Height / 2 - height / 2);
     }
 
     /// <summary>
@@ -1229,7 +1224,7 @@ internal static class DrawingExtensions
     /// <param name="width">Width of the object to draw in the returned point.</param>
     internal static float CenteredLeft(this RectangleF r, float width)
     {
-        return r.X + ((float)r.Width / 2 - (float)width / 2);
+        return r.X + (r.Width / 2 - width / 2);
     }
 
     /// <summary>
@@ -1238,7 +1233,7 @@ internal static class DrawingExtensions
     /// <param name="width">Width of the object.</param>
     internal static float RightAlignedLeft(this RectangleF r, float width)
     {
-        return r.X + ((float)r.Width - (float)width);
+        return r.X + (r.Width - width);
     }
 
     /// <summary>
@@ -1247,7 +1242,7 @@ internal static class DrawingExtensions
     /// <param name="height">Height of the object.</param>
     internal static float BottomAlignedTop(this RectangleF r, float height)
     {
-        return r.Y + ((float)r.Height - (float)height);
+        return r.Y + (r.Height - height);
     }
 
     /// <summary>
@@ -1829,17 +1824,17 @@ internal static class DrawingExtensions
     }
 
 
-    internal static bool IsTopOrMiddleCenter(this ContentAlignment textAlign)
+    internal static bool IsCenterColumnAligned(this ContentAlignment textAlign)
     {
         return textAlign == ContentAlignment.TopCenter || textAlign == ContentAlignment.BottomCenter || textAlign == ContentAlignment.MiddleCenter;
     }
 
-    internal static bool IsTopOrMiddleLeft(this ContentAlignment textAlign)
+    internal static bool IsLeftColumnAligned(this ContentAlignment textAlign)
     {
         return textAlign == ContentAlignment.TopLeft || textAlign == ContentAlignment.MiddleLeft || textAlign == ContentAlignment.BottomLeft;
     }
 
-    internal static bool IsTopOrMiddleRight(this ContentAlignment textAlign)
+    internal static bool IsRightColumnAligned(this ContentAlignment textAlign)
     {
         return textAlign == ContentAlignment.TopRight || textAlign == ContentAlignment.MiddleRight || textAlign == ContentAlignment.BottomRight;
     }
@@ -1920,7 +1915,7 @@ internal static class DrawingExtensions
         textRectangle = bounds.PlaceInAlignment(textSize, align);
 
         // True for every centered column value (top, middle and bottom), not only top and middle.
-        if (align.IsTopOrMiddleCenter())
+        if (align.IsCenterColumnAligned())
         {
             if (relation == TextImageRelation.ImageBeforeText)
             {
@@ -1937,7 +1932,7 @@ internal static class DrawingExtensions
             }
         }
         else
-        if (align.IsTopOrMiddleLeft())
+        if (align.IsLeftColumnAligned())
         {
             if (relation == TextImageRelation.ImageBeforeText)
             {
@@ -1952,7 +1947,7 @@ internal static class DrawingExtensions
             }
         }
         else
-        if (align.IsTopOrMiddleRight())
+        if (align.IsRightColumnAligned())
         {
             if (relation == TextImageRelation.ImageBeforeText)
             {
