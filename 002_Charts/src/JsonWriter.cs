@@ -61,8 +61,7 @@ internal static class JsonWriter
     public static StringBuilder AppendProperty
         (this StringBuilder builder, string name)
     {
-        AppendQuoted
-            (builder, name);
+        AppendQuoted(builder, name);
 
         builder.Append(ConfigKeys.Colon);
 
@@ -78,30 +77,12 @@ internal static class JsonWriter
         {
             // A ChartFont expands into three sibling properties, family, size and style, each
             // named with a suffix on the given name, separated by commas.
-            return
-                AppendProperty
-                (
-                    AppendSeparator
-                    (
-                        AppendProperty
-                        (
-                            AppendSeparator
-                            (
-                                AppendProperty
-                                (
-                                    builder, name + FontFamilySuffix,
-                                    font.FontName
-                                )
-                            ),
-                            name + FontSizeSuffix, font.Size
-                        )
-                    ),
-                    name + FontStyleSuffix, font.Style);
+            return builder.AppendProperty(name + FontFamilySuffix, font.FontName).AppendSeparator()
+                .AppendProperty(name + FontSizeSuffix, font.Size).AppendSeparator()
+                .AppendProperty(name + FontStyleSuffix, font.Style);
         }
 
-        return AppendValue
-            (builder.AppendProperty
-                                       (name), value);
+        return AppendValue(builder.AppendProperty(name), value);
     }
 
     public static StringBuilder EndObject
@@ -200,11 +181,7 @@ internal static class JsonWriter
         }
         else if (value is Color color)
         {
-            return
-             AppendValue
-                                (builder,
-                                   ToColorString(color)
-                                );
+            return AppendValue(builder, ToColorString(color));
         }
         else if (value is Enum)
         {
@@ -212,20 +189,12 @@ internal static class JsonWriter
             // literals; others become quoted strings with a lowered first letter.
             var enumText = value.ToString();
 
-            return (enumText.ToLower() ==
-                              ConfigKeys.False |
-                              enumText.ToLower() ==
-                              ConfigKeys.True) ?
-                                  builder.Append
-                                                 (enumText.ToLower()) :
-                                  AppendValue
-                               (builder, ArrayExtensions
-                                        .LowerFirst
-                                            (enumText));
+            return (enumText.ToLower() == ConfigKeys.False | enumText.ToLower() == ConfigKeys.True) ?
+                builder.Append(enumText.ToLower()) :
+                AppendValue(builder, ArrayExtensions.LowerFirst(enumText));
         }
 
-        var chartObject =
-                            value as IGunaChartObject;
+        var chartObject = value as IGunaChartObject;
 
         if (chartObject != null)
         {
@@ -299,42 +268,30 @@ internal static class JsonWriter
         if (labelPoint != null)
         {
             // A label point writes its label under the x key and its value under y.
-            return
-                   EndObject(AppendProperty
-                        (AppendSeparator
-                     (AppendProperty
-                 (BeginObject(builder), ConfigKeys.X,
-                 labelPoint.Label)), ConfigKeys.Y,
-                         labelPoint.Y));
+            return builder.BeginObject()
+                .AppendProperty(ConfigKeys.X, labelPoint.Label).AppendSeparator()
+                .AppendProperty(ConfigKeys.Y, labelPoint.Y)
+                .EndObject();
         }
 
         var scatterPoint = value as ScatterPoint;
         if (scatterPoint != null)
         {
-            return
-                   EndObject(AppendProperty
-                               (AppendSeparator(AppendProperty(BeginObject
-                                         (builder), ConfigKeys.X,
-                                        scatterPoint.X)),
-                                 ConfigKeys.Y, scatterPoint.Y));
+            return builder.BeginObject()
+                .AppendProperty(ConfigKeys.X, scatterPoint.X).AppendSeparator()
+                .AppendProperty(ConfigKeys.Y, scatterPoint.Y)
+                .EndObject();
         }
 
         var bubblePoint = value as BubblePoint;
         if (bubblePoint != null)
         {
             // A bubble point writes its radius under the r key after x and y.
-            return
-                   EndObject(AppendProperty(
-                                 AppendSeparator
-                                     (AppendProperty(
-                                 AppendSeparator
-                                     (AppendProperty(BeginObject(
-                                         builder), ConfigKeys.X,
-                                     bubblePoint.X)),
-                                 ConfigKeys.Y,
-                                     bubblePoint.Y)),
-                       ConfigKeys.R,
-                     bubblePoint.Radius));
+            return builder.BeginObject()
+                .AppendProperty(ConfigKeys.X, bubblePoint.X).AppendSeparator()
+                .AppendProperty(ConfigKeys.Y, bubblePoint.Y).AppendSeparator()
+                .AppendProperty(ConfigKeys.R, bubblePoint.Radius)
+                .EndObject();
         }
 
         // Null and any unrecognised type fall through to the null literal.

@@ -321,7 +321,11 @@ namespace Guna.Charts.WinForms.Design
 
             if (JsonWriter.IsInitialized)
             {
-                JsonWriter.EndObject(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.BeginObject(sb), ConfigKeys.Datasets, chart.Datasets)), ConfigKeys.Labels, new string[0])), ConfigKeys.Palettes, chart.PaletteCustomColors));
+                sb.BeginObject()
+                    .AppendProperty(ConfigKeys.Datasets, chart.Datasets).AppendSeparator()
+                    .AppendProperty(ConfigKeys.Labels, new string[0]).AppendSeparator()
+                    .AppendProperty(ConfigKeys.Palettes, chart.PaletteCustomColors)
+                    .EndObject();
             }
 
             return sb;
@@ -337,7 +341,22 @@ namespace Guna.Charts.WinForms.Design
 
             if (JsonWriter.IsInitialized)
             {
-                JsonWriter.EndObject(JsonWriter.EndObject(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.EndObject(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.BeginObject(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.AppendSeparator(JsonWriter.AppendProperty(JsonWriter.BeginObject(JsonWriter.BeginObject(sb), ConfigKeys.Options), ConfigKeys.Responsive, true)), ConfigKeys.MaintainAspectRatio, false)), ConfigKeys.Tooltips, chart.Tooltips)), ConfigKeys.Animation, chart.Animation)), ConfigKeys.Legend, chart.Legend)), ConfigKeys.Title, chart.Title)), ConfigKeys.Scales), ConfigKeys.XAxes, chart.XAxes)), ConfigKeys.YAxes, chart.YAxes))), ConfigKeys.Zoom, chart.Zoom)), ConfigKeys.Scale, chart.ZAxes)));
+                sb.BeginObject()
+                    .BeginObject(ConfigKeys.Options)
+                    .AppendProperty(ConfigKeys.Responsive, true).AppendSeparator()
+                    .AppendProperty(ConfigKeys.MaintainAspectRatio, false).AppendSeparator()
+                    .AppendProperty(ConfigKeys.Tooltips, chart.Tooltips).AppendSeparator()
+                    .AppendProperty(ConfigKeys.Animation, chart.Animation).AppendSeparator()
+                    .AppendProperty(ConfigKeys.Legend, chart.Legend).AppendSeparator()
+                    .AppendProperty(ConfigKeys.Title, chart.Title).AppendSeparator()
+                    .BeginObject(ConfigKeys.Scales)
+                    .AppendProperty(ConfigKeys.XAxes, chart.XAxes).AppendSeparator()
+                    .AppendProperty(ConfigKeys.YAxes, chart.YAxes)
+                    .EndObject().AppendSeparator()
+                    .AppendProperty(ConfigKeys.Zoom, chart.Zoom).AppendSeparator()
+                    .AppendProperty(ConfigKeys.Scale, chart.ZAxes)
+                    .EndObject()
+                    .EndObject();
             }
 
             return sb;
@@ -375,9 +394,7 @@ namespace Guna.Charts.WinForms.Design
             isInitializing = true;
             Task.Factory.StartNew(() =>
             {
-                string src = ChartUtils.DecompressText(Resources.core);
-                Initialize(src);
-                src = null;
+                Initialize(ChartUtils.DecompressText(Resources.core));
 
                 isInitializing = false;
             });
@@ -444,7 +461,6 @@ namespace Guna.Charts.WinForms.Design
         }
         public void Export()
         {
-            string filename;
             var image = ToImage();
 
             if (image == null)
@@ -464,9 +480,7 @@ namespace Guna.Charts.WinForms.Design
                 {
                     try
                     {
-                        filename = sfd.FileName;
-
-                        image.Save(filename, sfd.FilterIndex == 2 ? ImageFormat.Jpeg : ImageFormat.Png);
+                        image.Save(sfd.FileName, sfd.FilterIndex == 2 ? ImageFormat.Jpeg : ImageFormat.Png);
                     }
                     catch (Exception ex)
                     {
