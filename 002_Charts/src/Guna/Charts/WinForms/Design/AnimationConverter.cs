@@ -17,11 +17,11 @@ namespace Guna.Charts.WinForms.Design
 
         public override object ConvertFrom(ITypeDescriptorContext context, CultureInfo culture, object value)
         {
-            if (value is string _value)
+            if (value is string text)
             {
                 // A null result means the text could not be read, so the original value goes to
                 // the standard conversion.
-                Animation animation = Animation.TryParse(_value, culture);
+                Animation animation = Animation.TryParse(text, culture);
                 return animation != null ? animation : base.ConvertFrom(context, culture, value);
             }
             return base.ConvertFrom(context, culture, value);

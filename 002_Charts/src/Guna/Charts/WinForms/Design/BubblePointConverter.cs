@@ -16,14 +16,14 @@ namespace Guna.Charts.WinForms.Design
 
         public override object ConvertFrom(ITypeDescriptorContext context, CultureInfo culture, object value)
         {
-            var _value = value as string;
-            if (_value == null)
+            var text = value as string;
+            if (text == null)
             {
                 return base.ConvertFrom(context, culture, value);
             }
-            string str = _value.Trim();
+            string trimmed = text.Trim();
             // Blank or whitespace-only text is not parsed; it goes to the standard conversion.
-            if (str.Length == 0)
+            if (trimmed.Length == 0)
             {
                 return base.ConvertFrom(context, culture, value);
             }
@@ -34,23 +34,23 @@ namespace Guna.Charts.WinForms.Design
             // Parts are split on the given culture's list separator joined with a further
             // suffix.
             string[] separator = new string[] { culture.TextInfo.ListSeparator + Module.DecipherText("16", "66") };
-            string[] strArray2 = str.Split(separator, StringSplitOptions.None);
+            string[] parts = trimmed.Split(separator, StringSplitOptions.None);
             double x, y, r;
             // Fewer than three parts, or any part that fails to read as a number, hands the
             // original, untrimmed value to the standard conversion.
-            if (strArray2.Length < 3)
+            if (parts.Length < 3)
             {
                 return base.ConvertFrom(context, culture, value);
             }
-            if (!double.TryParse(strArray2[0], NumberStyles.Float | NumberStyles.AllowThousands, culture, out x))
+            if (!double.TryParse(parts[0], NumberStyles.Float | NumberStyles.AllowThousands, culture, out x))
             {
                 return base.ConvertFrom(context, culture, value);
             }
-            if (!double.TryParse(strArray2[1], NumberStyles.Float | NumberStyles.AllowThousands, culture, out y))
+            if (!double.TryParse(parts[1], NumberStyles.Float | NumberStyles.AllowThousands, culture, out y))
             {
                 return base.ConvertFrom(context, culture, value);
             }
-            if (!double.TryParse(strArray2[2], NumberStyles.Float | NumberStyles.AllowThousands, culture, out r))
+            if (!double.TryParse(parts[2], NumberStyles.Float | NumberStyles.AllowThousands, culture, out r))
             {
                 return base.ConvertFrom(context, culture, value);
             }

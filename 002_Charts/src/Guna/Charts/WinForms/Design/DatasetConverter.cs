@@ -21,13 +21,13 @@ namespace Guna.Charts.WinForms.Design
         /// with no arguments, so no property values are carried in the descriptor itself.
         /// </summary>
         public override object ConvertTo
-            (ITypeDescriptorContext context, CultureInfo info, object value, Type destType)
+            (ITypeDescriptorContext context, CultureInfo culture, object value, Type destType)
         {
             // GetConstructor returns null when the type has no public parameterless constructor.
             if (destType == typeof(System.ComponentModel.Design.Serialization.InstanceDescriptor))
                 return new System.ComponentModel.Design.Serialization.InstanceDescriptor(value.GetType().GetConstructor(new Type[0]), null, false);
 
-            return base.ConvertTo(context, info, value, destType);
+            return base.ConvertTo(context, culture, value, destType);
         }
     }
 }
