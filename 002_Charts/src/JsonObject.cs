@@ -176,20 +176,19 @@ internal class JsonObject : IEnumerable<KeyValuePair<string, object>>, IEnumerab
 
 	private string Serialize(JsonObject obj)
 	{
-		int num = 0;
+		int count = 0;
 		StringBuilder stringBuilder = new StringBuilder();
 		// Entries are written in dictionary enumeration order, comma-separated, with the key
 		// quoted as is, inside braces.
 		foreach (KeyValuePair<string, object> item in obj._values)
 		{
-			if (num > 0)
+			if (count > 0)
 			{
 				stringBuilder.Append(",");
 			}
-			string value = "\"" + item.Key + "\":";
-			stringBuilder.Append(value);
+			stringBuilder.Append("\"" + item.Key + "\":");
 			stringBuilder.Append(SerializeValue(item.Value));
-			num++;
+			count++;
 		}
 		return string.Format("{{{0}}}", stringBuilder);
 	}
@@ -209,16 +208,16 @@ internal class JsonObject : IEnumerable<KeyValuePair<string, object>>, IEnumerab
 
 	private string Serialize(IList list)
 	{
-		int num = 0;
+		int count = 0;
 		StringBuilder stringBuilder = new StringBuilder();
 		foreach (object item in list)
 		{
-			if (num > 0)
+			if (count > 0)
 			{
 				stringBuilder.Append(",");
 			}
 			stringBuilder.Append(SerializeValue(item));
-			num++;
+			count++;
 		}
 		return string.Format("[{0}]", stringBuilder);
 	}

@@ -61,7 +61,7 @@ internal sealed class JsonParser {
                 if (match.Success && Int64.TryParse(match.Groups[Module.DecipherText("465D5D5G45", "3228562D32")].Value, NumberStyles.Integer, NumberFormatInfo.InvariantInfo, out milliseconds)) {
                     // One millisecond is 10,000 ticks, so 1000 gives the epoch plus 10,000,000
                     // ticks, which is 1970-01-01 00:00:01 UTC.
-                    value = new DateTime(milliseconds * 10000L + EpochTicks, DateTimeKind.Utc);
+                    value = new DateTime(milliseconds * TimeSpan.TicksPerMillisecond + EpochTicks, DateTimeKind.Utc);
                 }
             }
         } else if (next == '[') {
@@ -116,8 +116,7 @@ internal sealed class JsonParser {
     private String ReadChars(Int32 count) {
         StringBuilder builder = new StringBuilder();
         for (Int32 index = 0; index < count; index++) {
-            Char current = ReadChar();
-            builder.Append(current);
+            builder.Append(ReadChar());
         }
 
         return builder.ToString();
@@ -160,8 +159,7 @@ internal sealed class JsonParser {
                 ReadChar();
             }
 
-            Object item = ParseValue();
-            list.Add(item);
+            list.Add(ParseValue());
         }
     }
 
@@ -289,14 +287,12 @@ internal sealed class JsonParser {
             }
 
             ReadChar();
-            Object value = ParseValue();
-            result.Add(name, value);
+            result.Add(name, ParseValue());
         }
     }
 
     private String ParseString() {
-        Boolean escaped;
-        return ParseString(out escaped);
+        return ParseString(out _);
     }
 
     private String ParseString(out Boolean startsEscaped) {
