@@ -2,7 +2,7 @@ Partial Class cargo_lookup
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeAirportPanels()
         Guna2Panel2.Size = New System.Drawing.Size(648, 305)
         Guna2Panel2.TabIndex = 103
         Guna2Panel2.Visible = False

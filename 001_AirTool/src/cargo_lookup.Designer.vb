@@ -835,10 +835,10 @@ Partial Class cargo_lookup
         Me.orig_wood.BackColor = System.Drawing.Color.FromArgb(CType(CType(25, Byte), Integer), CType(CType(25, Byte), Integer), CType(CType(53, Byte), Integer))
         Me.orig_wood.DisabledState.BorderColor = System.Drawing.Color.DarkGray
         Me.orig_wood.DisabledState.CustomBorderColor = System.Drawing.Color.DarkGray
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
+        InitializeTileButtons()
+        InitializeStoragePanel()
+        InitializeAirportPanels()
+        InitializeFactoriesAndTransfer()
     End Sub
 
     Friend WithEvents orig_wood As Guna.UI2.WinForms.Guna2TileButton

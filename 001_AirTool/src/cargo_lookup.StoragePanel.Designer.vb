@@ -5,7 +5,7 @@ Partial Class cargo_lookup
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeStoragePanel()
         Guna2TileButton33.FillColor = Color.Transparent
         Guna2TileButton33.Font = New Font("Segoe UI", 9.0!)
         Guna2TileButton33.ForeColor = Color.White
