@@ -72,8 +72,7 @@ internal static class JsonWriter
         (this StringBuilder builder, string name,
                                      object value)
     {
-        ChartFont font;
-        if ((font = value as ChartFont) != null)
+        if (value is ChartFont font)
         {
             // A ChartFont expands into three sibling properties, family, size and style, each
             // named with a suffix on the given name, separated by commas.
@@ -238,8 +237,7 @@ internal static class JsonWriter
         }
         else
         {
-            IEnumerable enumerable = null;
-            if ((enumerable = value as IEnumerable) != null)
+            if (value is IEnumerable enumerable)
             {
                 BeginArray(builder);
 
