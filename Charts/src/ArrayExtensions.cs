@@ -23,7 +23,7 @@ internal static partial class ArrayExtensions
         return list.ToArray();
     }
 
-    public static bool Contains2<T>(this T[] array, T item)
+    public static bool ContainsItem<T>(this T[] array, T item)
     {
         var list = array.ToList();
         return list.Contains(item);

@@ -32,9 +32,9 @@ internal sealed class BrowserRegistrySettings
 				return new RegistryRoot(Registry.CurrentUser);
 			}
 		}
-		private RegistryRoot(RegistryKey Root)
+		private RegistryRoot(RegistryKey root)
 		{
-			this.root = Root;
+			this.root = root;
 		}
 		private RegistryKey root;
 	}

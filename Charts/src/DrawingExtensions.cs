@@ -528,19 +528,19 @@ internal static class DrawingExtensions
     internal static double MultiplyThenDivide(this double n1, double n2, double n3) => n1 * n2 / n3;
 
     /// <summary>
-    /// Example: 25 of 200 is 12.5 percent. A val2 of 0 gives infinity or NaN.
+    /// Example: 25 of 200 is 12.5 percent. A total of 0 gives infinity or NaN.
     /// </summary>
-    internal static float PercentOf(float val1, float val2) => (float)(val1 * 100d / val2);
+    internal static float PercentOf(float value, float total) => (float)(value * 100d / total);
     /// <summary>
     /// Example: 25 percent of 80 is 20.
     /// </summary>
-    internal static float ApplyPercent(this float val1, float val2) => (float)(val1 * val2 / 100d);
+    internal static float ApplyPercent(this float percent, float total) => (float)(percent * total / 100d);
 
     /// <summary>
     /// This truncates toward zero: 1 of 3 is 33.33 percent, returned as 33.
     /// </summary>
-    internal static int PercentOf(int v1, int v2) => (int)PercentOf((float)v1, (float)v2);
-    internal static int ApplyPercent(this int v1, int v2) => (int)ApplyPercent((float)v1, (float)v2);
+    internal static int PercentOf(int value, int total) => (int)PercentOf((float)value, (float)total);
+    internal static int ApplyPercent(this int percent, int total) => (int)ApplyPercent((float)percent, (float)total);
 
     /// <summary>
     /// Returns a string the same length as val, made only of ch. For example "abc" with '*' gives
