@@ -41,8 +41,7 @@ internal static class JsonWriter
         builder.Append(ConfigKeys.Quote);
     }
 
-    public static StringBuilder BeginObject
-        (this StringBuilder builder, string name)
+    public static StringBuilder BeginObject(this StringBuilder builder, string name)
     {
         AppendProperty(builder, name);
 
@@ -51,15 +50,13 @@ internal static class JsonWriter
         return builder;
     }
 
-    public static StringBuilder BeginObject
-        (this StringBuilder builder)
+    public static StringBuilder BeginObject(this StringBuilder builder)
     {
         builder.Append(ConfigKeys.OpenBrace);
         return builder;
     }
 
-    public static StringBuilder AppendProperty
-        (this StringBuilder builder, string name)
+    public static StringBuilder AppendProperty(this StringBuilder builder, string name)
     {
         AppendQuoted(builder, name);
 
@@ -68,9 +65,7 @@ internal static class JsonWriter
         return builder;
     }
 
-    public static StringBuilder AppendProperty
-        (this StringBuilder builder, string name,
-                                     object value)
+    public static StringBuilder AppendProperty(this StringBuilder builder, string name, object value)
     {
         if (value is ChartFont font)
         {
@@ -84,29 +79,25 @@ internal static class JsonWriter
         return AppendValue(builder.AppendProperty(name), value);
     }
 
-    public static StringBuilder EndObject
-        (this StringBuilder builder)
+    public static StringBuilder EndObject(this StringBuilder builder)
     {
         builder.Append(ConfigKeys.CloseBrace);
         return builder;
     }
 
-    public static StringBuilder BeginArray
-        (this StringBuilder builder)
+    public static StringBuilder BeginArray(this StringBuilder builder)
     {
         builder.Append(ConfigKeys.OpenBracket);
         return builder;
     }
 
-    public static StringBuilder EndArray
-        (this StringBuilder builder)
+    public static StringBuilder EndArray(this StringBuilder builder)
     {
         builder.Append(ConfigKeys.CloseBracket);
         return builder;
     }
 
-    public static StringBuilder AppendSeparator
-        (this StringBuilder builder)
+    public static StringBuilder AppendSeparator(this StringBuilder builder)
     {
         builder.Append(ConfigKeys.Comma);
         return builder;
@@ -135,8 +126,7 @@ internal static class JsonWriter
         return "#" + color.R.ToString("X2") + color.G.ToString("X2") + color.B.ToString("X2");
     }
 
-    public static StringBuilder AppendValue
-        (this StringBuilder builder, object value)
+    public static StringBuilder AppendValue(this StringBuilder builder, object value)
     {
         string text = value as string;
 
@@ -150,33 +140,27 @@ internal static class JsonWriter
         // machine's locale.
         if (value is int intValue)
         {
-            return
-             builder.Append(XmlConvert.ToString(intValue));
+            return builder.Append(XmlConvert.ToString(intValue));
         }
         else if (value is float floatValue)
         {
-            return
-             builder.Append(XmlConvert.ToString(floatValue));
+            return builder.Append(XmlConvert.ToString(floatValue));
         }
         else if (value is double doubleValue)
         {
-            return
-             builder.Append(XmlConvert.ToString(doubleValue));
+            return builder.Append(XmlConvert.ToString(doubleValue));
         }
         else if (value is decimal decimalValue)
         {
-            return
-             builder.Append(XmlConvert.ToString(decimalValue));
+            return builder.Append(XmlConvert.ToString(decimalValue));
         }
         else if (value is byte byteValue)
         {
-            return
-             builder.Append(XmlConvert.ToString(byteValue));
+            return builder.Append(XmlConvert.ToString(byteValue));
         }
         else if (value is bool boolValue)
         {
-            return
-             builder.Append(XmlConvert.ToString(boolValue));
+            return builder.Append(XmlConvert.ToString(boolValue));
         }
         else if (value is Color color)
         {
