@@ -52,20 +52,10 @@ internal static class ContentLayoutHelpers
     /// </summary>
     internal static Color AverageColor(Color first, Color second)
     {
-      var firstAlpha = first.A;
-      var firstRed    = first.R;
-      var firstGreen     = first.G;
-      var firstBlue   = first.B;
-
-      var secondAlpha   = second.A;
-      var secondRed    = second.R;
-      var secondGreen     = second.G;
-      var secondBlue   = second.B;
-
-      var alpha  = (firstAlpha + secondAlpha) / 2;
-      var red    = (firstRed + secondRed) / 2;
-      var green    = (firstGreen + secondGreen) / 2;
-      var blue    = (firstBlue + secondBlue) / 2;
+      var alpha = (first.A + second.A) / 2;
+      var red = (first.R + second.R) / 2;
+      var green = (first.G + second.G) / 2;
+      var blue = (first.B + second.B) / 2;
 
       return Color.FromArgb(alpha, red, green, blue);
     }
